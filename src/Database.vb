@@ -1,0 +1,156 @@
+Imports System.Data.OleDb
+Partial Public Class Database
+    Private conn As OleDbConnection
+    Public Shared sConn As String     '数据源连接字符串
+    Public Shared strDW As String
+    Public Shared StrDialog As String
+    Public Shared StrDec As String
+    Public Shared blnReg As Boolean   '是否注册
+    Public Shared StrKF As String
+    Public Shared StrUser As String
+    Public Shared StrUserId As String
+    Public Shared blnZN As Boolean
+    Public Shared strPrint As String
+    Public Shared IngHF As Int32
+    Public Shared ingBJ As Int32
+    ''' <summary>
+    ''' Startup runs in order: splash, company name, first-run defaults, licence check, login, then
+    ''' the main window. Any exception is shown in a message box and startup ends.
+    ''' </summary>
+    Shared Sub Main()
+
+        Try
+            Application.EnableVisualStyles()
+
+            Dim frmS As New FrmStart
+            frmS.pgb.Value = 5
+            frmS.Show()
+
+            frmS.pgb.Value = 12
+            Dim dvCP As New DataView
+            Dim db As New Database
+            ' The company name feeds the registration hash below. Without a 'dw' row, the fallback
+            ' name is used, so the expected code follows whichever name is loaded.
+            dvCP = db.RunSelectSQL("SELECT nr FROM sys_System WHERE xm='dw'")
+            If dvCP.Count > 0 Then
+                strDW = dvCP.Item(0).Item("nr")
+            Else
+                strDW = "示例单位试用版"
+            End If
+            frmS.pgb.Value = 35
+            Dim IngUserID As Integer
+            ' A UserID of 0 (setting absent) marks the first run. Defaults are written only then,
+            ' so later changes to these settings are kept.
+            IngUserID = GetSetting("TelveRenV5", "ypjxc", "UserID", 0)
+            If IngUserID = 0 Then
+                SaveSetting("TelveRenV5", "ypjxc", "AutoBak", 1)
+                SaveSetting("TelveRenV5", "ypjxc", "kf", 1)
+                SaveSetting("TelveRenV5", "ypjxc", "Tab", 1)
+                SaveSetting("TelveRenV5", "ypjxc", "Tools", 1)
+                SaveSetting("TelveRenV5", "ypjxc", "UserID", "001")
+                SaveSetting("TelveRenV5", "ypjxc", "ZN", 0)
+                SaveSetting("TelveRenV5", "ypjxc", "ZTL", 1)
+                SaveSetting("TelveRenV5", "ypjxc", "Print", "5.8小票样式")
+            End If
+            frmS.pgb.Value = 55
+            Dim StrS As String = GetSetting("TelveRenV5", "ypjxc", "注册码", 0)
+            ' Only a 25-character stored code is checked. Any other length leaves blnReg False and
+            ' startup continues unregistered.
+            If GetSetting("TelveRenV5", "ypjxc", "注册码", 0).ToString.Length = 25 Then
+                Dim StrKey As String = "<REGISTRATION_KEY>"
+                Dim StrJQM As String = GetSetting("TelveRenV5", "ypjxc", "机器码", 0)
+                Dim StrJQM_New As String = db.MD5Str(StrKey).ToUpper
+                ' A stored machine code that differs stops startup here, before the login form
+                ' opens.
+                If StrJQM = StrJQM_New Then
+                    Dim tmpdw As String
+                    tmpdw = strDW
+                    Dim StrxAA As String = db.MD5Str(tmpdw).ToUpper
+                    Dim StrME As String
+                    StrME = db.MD5Str(StrKey).ToUpper & StrxAA
+                    StrME = StrReverse(StrME)
+                    Dim key1 As String
+                    Dim key2 As String
+                    Dim key3 As String
+                    Dim key4 As String
+                    ' key1 holds StrME's length converted to text, not a substring.
+                    key1 = StrME.Length
+                    key2 = Mid(StrME, 6, 26)
+                    key3 = Left(StrME, 5)
+                    key4 = Right(StrME, 36)
+                    Dim strFF As String
+                    strFF = key2 & key3 & key1 & key4
+                    Dim mAA As String
+                    mAA = db.MD5Str(strFF)
+                    Dim mxt1 As String
+                    Dim mxt2 As String
+                    Dim mxt3 As String
+                    Dim mxt4 As String
+                    mxt1 = Mid(mAA, 1, 5)
+                    mxt2 = Mid(mAA, 7, 12)
+                    mxt3 = Mid(mAA, 16, 26)
+                    mxt4 = Mid(mAA, 27, 38)
+
+                    Dim mOne As String
+                    mOne = Mid(mAA, 58, 62)
+
+                    '注册号
+                    Dim StrZCH2 As String
+                    Dim StrZCH As String
+                    StrZCH2 = mxt1 + mxt3 + mxt4 + mOne + mxt1
+                    StrZCH = db.MD5Str(StrZCH2).ToUpper
+                    '将注册码颠倒
+                    Dim mAAA As String
+                    mAAA = StrReverse(StrZCH)
+                    mAAA = db.MD5Str(mAAA).ToUpper
+
+                    Dim ma As String
+                    Dim mb As String
+                    Dim mc As String
+                    Dim md As String
+                    Dim me4 As String
+
+                    mAAA = db.MD5Str(mAAA).ToUpper
+
+                    ma = Mid(mAAA, 2, 5)
+                    mb = Mid(mAAA, 8, 5)
+                    mc = Mid(mAAA, 14, 5)
+                    md = Mid(mAAA, 20, 5)
+                    me4 = Mid(mAAA, 26, 5)
+                    Dim strMT As String
+                    ' Five 5-character slices give a 25-character code, matching the length test
+                    ' above.
+                    strMT = ma + mb + mc + md + me4
+
+                    If strMT = GetSetting("TelveRenV5", "ypjxc", "注册码", 0).ToString Then
+                        blnReg = True
+                    Else
+                        blnReg = False
+                    End If
+                Else
+                    Dim N As Integer
+                    N = MessageBox.Show("注册信息不正确,请您遵守《软件著作权保护法》!" + Chr(13) + Chr(13) + "如需正常使用本软件请联系:400-000-0000 QQ:10000 谢谢合作！", "示例科技", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                    Exit Sub
+                End If
+            Else
+                blnReg = False
+            End If
+            frmS.pgb.Value = 90
+            Threading.Thread.Sleep(100)
+            Dim frm As New FrmLogin
+            frmS.pgb.Value = 100
+            ' Login is modal. The splash closes afterwards, and the main window runs only when
+            ' login sets bResult.
+            frm.ShowDialog()
+            frmS.Close()
+            If frm.bResult = True Then
+                StrUser = frm.cboName.Text
+                StrUserId = frm.cboName.SelectedValue
+                Dim frmm As New FrmMain
+                Application.Run(frmm)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+End Class

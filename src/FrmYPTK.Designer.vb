@@ -1,0 +1,93 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmYPTK
+    Inherits System.Windows.Forms.Form
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSaveP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnOpen As System.Windows.Forms.Button
+    Friend WithEvents tbID As System.Windows.Forms.TextBox
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents txtGY As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnitQY As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents cboCCTJ As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents btnYP As System.Windows.Forms.Button
+    Friend WithEvents cboBZ As System.Windows.Forms.ComboBox
+    Friend WithEvents cboYSJL As System.Windows.Forms.ComboBox
+    Friend WithEvents cboWGZL As System.Windows.Forms.ComboBox
+    Friend WithEvents cboHGZ As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCGY As System.Windows.Forms.ComboBox
+    Friend WithEvents cboYSR As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtPZWH As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtYXQ As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtJXCJ As System.Windows.Forms.TextBox
+    Friend WithEvents lblJXCJ As System.Windows.Forms.Label
+    Friend WithEvents txtLSJE As System.Windows.Forms.TextBox
+    Friend WithEvents lblLSJE As System.Windows.Forms.Label
+    Friend WithEvents txtPrice As System.Windows.Forms.TextBox
+    Friend WithEvents txtPFJE As System.Windows.Forms.TextBox
+    Friend WithEvents lblPFJE As System.Windows.Forms.Label
+    Friend WithEvents lblPrice As System.Windows.Forms.Label
+    Friend WithEvents txtPFJ As System.Windows.Forms.TextBox
+    Friend WithEvents lblPFJ As System.Windows.Forms.Label
+    Friend WithEvents txtJJJE As System.Windows.Forms.TextBox
+    Friend WithEvents txtJJ As System.Windows.Forms.TextBox
+    Friend WithEvents txtNum As System.Windows.Forms.TextBox
+    Friend WithEvents txtPH As System.Windows.Forms.TextBox
+    Friend WithEvents lblYXQ As System.Windows.Forms.Label
+    Friend WithEvents lblJJJE As System.Windows.Forms.Label
+    Friend WithEvents lblJJ As System.Windows.Forms.Label
+    Friend WithEvents lblNum As System.Windows.Forms.Label
+    Friend WithEvents lblPH As System.Windows.Forms.Label
+    Friend WithEvents txtCD As System.Windows.Forms.TextBox
+    Friend WithEvents txtDW As System.Windows.Forms.TextBox
+    Friend WithEvents txtGG As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtYP As System.Windows.Forms.TextBox
+    Friend WithEvents lblCD As System.Windows.Forms.Label
+    Friend WithEvents lblUnit As System.Windows.Forms.Label
+    Friend WithEvents lblGG As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblBM As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsljd As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbJD As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripStatusLabel8 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslSum As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslJJ As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslPF As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslLS As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslCE As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvYP As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvName As System.Windows.Forms.DataGridView
+    Friend WithEvents txtFP As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+End Class

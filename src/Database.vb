@@ -153,4 +153,112 @@ Partial Public Class Database
             MsgBox(ex.Message)
         End Try
     End Sub
+    ''' <summary>A connection on sConn, closed until the caller opens it.</summary>
+    Public ReadOnly Property Connection() As OleDbConnection
+        Get
+            conn = New OleDbConnection(sConn)
+            Return conn
+        End Get
+    End Property
+
+    ''' <summary>Runs a query and returns its rows.</summary>
+    Public Function RunSelectSQL(ByVal sql As String, ByVal ParamArray values() As Object) As DataView
+        Dim dt As New DataTable
+        Dim cmd As New OleDbCommand(sql, Connection)
+        For Each v As Object In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        Using da As New OleDbDataAdapter(cmd)
+            da.Fill(dt)
+        End Using
+        Return dt.DefaultView
+    End Function
+
+    ''' <summary>True when the query finds at least one row.</summary>
+    Public Function isRepeat(ByVal sql As String, ByVal ParamArray values() As Object) As Boolean
+        Return RunSelectSQL(sql, values).Count > 0
+    End Function
+
+    ''' <summary>Runs an INSERT, UPDATE or DELETE with its values as ? parameters.</summary>
+    Public Function RunSQL(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Using cn As OleDbConnection = Connection
+            cn.Open()
+            Using cmd As New OleDbCommand(sql, cn)
+                For Each v As Object In values
+                    cmd.Parameters.AddWithValue("?", v)
+                Next
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Shows the rows in a grid under the given headers and returns their table.</summary>
+    Public Function FillGrid(ByVal dgv As DataGridView, ByVal dv As DataView, ByVal ParamArray heads() As String) As DataTable
+        dgv.DataSource = dv.Table
+        For i As Integer = 0 To heads.Length - 1
+            dgv.Columns(i).HeaderText = heads(i)
+        Next
+        Return dv.Table
+    End Function
+
+    ''' <summary>
+    ''' Saves one record of a list whose first two columns are its code (ID) and name: refuses an
+    ''' empty code or name and, when adding, a code that exists already.
+    ''' </summary>
+    Public Function SaveItem(ByVal table As String, ByVal isNew As Boolean, ByVal cols As String, ByVal ParamArray values() As Object) As Boolean
+        If values(0).ToString.Trim = "" Or values(1).ToString.Trim = "" Then
+            MsgBox("编码和名称不能为空！", MsgBoxStyle.Information, "提示")
+            Return False
+        End If
+        Dim names() As String = cols.Split(","c)
+        If isNew Then
+            If isRepeat("SELECT ID FROM " & table & " WHERE ID=?", values(0)) Then
+                MsgBox("该编码已存在，请重新输入！", MsgBoxStyle.Information, "提示")
+                Return False
+            End If
+            RunSQL("INSERT INTO " & table & " (" & cols & ") VALUES (" & String.Join(",", Enumerable.Repeat("?", names.Length)) & ")", values)
+        Else
+            Dim vals As New List(Of Object)(values.Skip(1))
+            vals.Add(values(0))
+            RunSQL("UPDATE " & table & " SET " & String.Join("=?,", names.Skip(1)) & "=? WHERE ID=?", vals.ToArray)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>Deletes the grid's current record after a Yes/No question.</summary>
+    Public Function DeleteItem(ByVal table As String, ByVal dgv As DataGridView) As Boolean
+        If dgv.CurrentRow Is Nothing Then Return False
+        If MsgBox("确定要删除选中的记录吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "删除") <> MsgBoxResult.Yes Then Return False
+        RunSQL("DELETE FROM " & table & " WHERE ID=?", dgv.CurrentRow.Cells("ID").Value)
+        Return True
+    End Function
+
+    ''' <summary>Loads the grid's current record into the boxes, in column order.</summary>
+    Public Function EditItem(ByVal dgv As DataGridView, ByVal ParamArray boxes() As Control) As Boolean
+        If dgv.CurrentRow Is Nothing Then Return False
+        For i As Integer = 0 To boxes.Length - 1
+            boxes(i).Text = dgv.CurrentRow.Cells(i).Value.ToString
+        Next
+        Return True
+    End Function
+
+    Public Function GUIDcreate() As String
+        Return Guid.NewGuid().ToString()
+    End Function
+
+    ''' <summary>MD5 of the text as 32 lower-case hex characters.</summary>
+    Public Function MD5Str(ByVal s As String) As String
+        Using md5 As Security.Cryptography.MD5 = Security.Cryptography.MD5.Create()
+            Return BitConverter.ToString(md5.ComputeHash(Text.Encoding.UTF8.GetBytes(s))).Replace("-", "").ToLower()
+        End Using
+    End Function
+
+    Public Sub InitSex(ByVal cbo As ComboBox)
+        cbo.Items.AddRange(New Object() {"男", "女"})
+    End Sub
+
+    ''' <summary>Member levels.</summary>
+    Public Sub InitJB(ByVal cbo As ComboBox)
+        cbo.Items.AddRange(New Object() {"普通会员", "银卡会员", "金卡会员"})
+    End Sub
 End Class

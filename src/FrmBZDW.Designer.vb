@@ -33,4 +33,35 @@ Partial Class FrmBZDW
     Friend WithEvents lblName As System.Windows.Forms.Label
     Friend WithEvents lblID As System.Windows.Forms.Label
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsbNew = New ToolStripButton With {.Text = "新增"}
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.tsbDel = New ToolStripButton With {.Text = "删除"}
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.StatusStrip1 = New StatusStrip
+        Me.ToolStripStatusLabel1 = New ToolStripStatusLabel With {.Text = "状态："}
+        Me.tslZT = New ToolStripStatusLabel
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.Panel1 = New Panel With {.Dock = DockStyle.Right, .Width = 230}
+        Me.lblID = New Label With {.Text = "编码：", .Location = New Point(10, 15), .AutoSize = True}
+        Me.txtID = New TextBox With {.Location = New Point(70, 12), .Width = 145}
+        Me.lblName = New Label With {.Text = "名称：", .Location = New Point(10, 45), .AutoSize = True}
+        Me.txtName = New TextBox With {.Location = New Point(70, 42), .Width = 145}
+        Me.Panel2 = New Panel With {.Dock = DockStyle.Bottom, .Height = 70}
+        Me.lblZT = New Label With {.Location = New Point(10, 8), .AutoSize = True, .ForeColor = Color.Blue}
+        Me.btnSave = New Button With {.Text = "保存", .Location = New Point(30, 32), .Width = 75}
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(120, 32), .Width = 75}
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbNew, Me.tsbEdit, Me.tsbDel, Me.tsbClose})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.ToolStripStatusLabel1, Me.tslZT})
+        Me.Panel2.Controls.AddRange(New Control() {Me.lblZT, Me.btnSave, Me.btnClose})
+        Me.Panel1.Controls.AddRange(New Control() {Me.Panel2, Me.lblID, Me.txtID, Me.lblName, Me.txtName})
+        Me.ClientSize = New Size(640, 420)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "药品单位设置"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

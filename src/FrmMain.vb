@@ -19,27 +19,65 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
+#Region "主窗口"
+
+    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        tslName.Text = "操作员：" & Database.StrUser
+        tslUnit.Text = Database.strDW
+        tslDW.Text = Database.strDW
+        tslReg.Text = IIf(Database.blnReg, "已注册", "试用版")
+        tslTime.Text = Now.ToString
+        ' The View menu's choices are kept in the settings that Main writes on the first run.
+        Tools.Visible = GetSetting("TelveRenV5", "ypjxc", "Tools", 1) = 1
+        stsZT.Visible = GetSetting("TelveRenV5", "ypjxc", "ZTL", 1) = 1
+        SplitContainer1.Visible = GetSetting("TelveRenV5", "ypjxc", "Tab", 1) = 1
+        工具栏ToolStripMenuItem.Checked = GetSetting("TelveRenV5", "ypjxc", "Tools", 1) = 1
+        状态栏ToolStripMenuItem.Checked = GetSetting("TelveRenV5", "ypjxc", "ZTL", 1) = 1
+        控制面板ToolStripMenuItem.Checked = GetSetting("TelveRenV5", "ypjxc", "Tab", 1) = 1
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        tslTime.Text = Now.ToString
+    End Sub
+
+    Private Sub 工具栏ToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 工具栏ToolStripMenuItem.CheckedChanged
+        Tools.Visible = 工具栏ToolStripMenuItem.Checked
+        SaveSetting("TelveRenV5", "ypjxc", "Tools", IIf(工具栏ToolStripMenuItem.Checked, 1, 0))
+    End Sub
+
+    Private Sub 状态栏ToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 状态栏ToolStripMenuItem.CheckedChanged
+        stsZT.Visible = 状态栏ToolStripMenuItem.Checked
+        SaveSetting("TelveRenV5", "ypjxc", "ZTL", IIf(状态栏ToolStripMenuItem.Checked, 1, 0))
+    End Sub
+
+    Private Sub 控制面板ToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 控制面板ToolStripMenuItem.CheckedChanged
+        SplitContainer1.Visible = 控制面板ToolStripMenuItem.Checked
+        SaveSetting("TelveRenV5", "ypjxc", "Tab", IIf(控制面板ToolStripMenuItem.Checked, 1, 0))
+    End Sub
+
+#End Region
+
 #Region "窗口"
 
     ''' <summary>
     ''' LayoutMdi arranges only MDI child windows; with none open nothing changes.
     ''' </summary>
-    Private Sub 层叠CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 层叠CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 层叠CToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.Cascade)
     End Sub
 
-    Private Sub 水平平铺HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 水平平铺HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 水平平铺HToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.TileHorizontal)
     End Sub
 
-    Private Sub 垂直平铺VToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 垂直平铺VToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 垂直平铺VToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.TileVertical)
     End Sub
 
     ''' <summary>
     ''' ArrangeIcons only lines up minimized child windows; the others keep their place.
     ''' </summary>
-    Private Sub 排ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 排ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 排ToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.ArrangeIcons)
     End Sub
 
@@ -51,11 +89,11 @@ Partial Public Class FrmMain
     ''' Close raises FormClosing, so an exit can still be cancelled there; the Exit menu item
     ''' behaves the same.
     ''' </summary>
-    Private Sub tsbExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExit.Click
         Me.Close()
     End Sub
 
-    Private Sub MnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuExit.Click
         Me.Close()
     End Sub
 
@@ -63,59 +101,106 @@ Partial Public Class FrmMain
 
 #Region "快捷方式"
 
+    ''' <summary>Opens a screen as a child window of the main window.</summary>
+    Private Sub OpenChild(ByVal frm As Form)
+        frm.MdiParent = Me
+        frm.Show()
+    End Sub
+
+    ''' <summary>Each menu item carries the type of the screen it opens in its Tag.</summary>
+    Private Sub MenuScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuRK.Click, MnuTK.Click, MnuTJ.Click, MnuYH.Click, MnuHYHF.Click, 药品库存表ToolStripMenuItem.Click, 入库单查询ToolStripMenuItem.Click, 出库单查询ToolStripMenuItem.Click, 按供药单位查询ToolStripMenuItem.Click, 按会员查询ToolStripMenuItem.Click, 按销售员查询ToolStripMenuItem.Click, 效期预警表ToolStripMenuItem.Click, 待购药品查询ToolStripMenuItem.Click, 药品进销存报表ToolStripMenuItem.Click, 修改个人密码CToolStripMenuItem.Click, 药典管理ToolStripMenuItem.Click, 药品单位设置ToolStripMenuItem.Click, 药品分类设置ToolStripMenuItem1.Click, MnuJX.Click, 供药单位设置ToolStripMenuItem.Click, 销售员设置ToolStripMenuItem.Click, 会员管理ToolStripMenuItem.Click, 系统初始化ToolStripMenuItem.Click, 备份数据库ToolStripMenuItem.Click, 药品购进记录ToolStripMenuItem.Click, 药品验收记录ToolStripMenuItem.Click, 医疗器械验收台帐ToolStripMenuItem.Click, 进口药品质量验收台帐ToolStripMenuItem.Click, 中药饮片中ToolStripMenuItem.Click, 药品养护报表ToolStripMenuItem.Click, 效期药品催销表ToolStripMenuItem.Click, 软件注册RToolStripMenuItem.Click, 关于AToolStripMenuItem.Click
+        OpenChild(Activator.CreateInstance(CType(sender, ToolStripItem).Tag))
+    End Sub
+
+    Private Sub Feature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmYPRK)
+    End Sub
+
+    Private Sub Feature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmYPTK)
+    End Sub
+
+    Private Sub Feature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmYPTJ)
+    End Sub
+
+    Private Sub Feature4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmRKCX)
+    End Sub
+
+    Private Sub Feature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmDGYP)
+    End Sub
+
+    Private Sub Feature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmXQYJ)
+    End Sub
+
+    Private Sub Feature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmKCCX)
+    End Sub
+
+    Private Sub Feature8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmHYGL)
+    End Sub
+
+    Private Sub Feature9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        OpenChild(New FrmYPJXC)
+    End Sub
+
     ''' <summary>
     ''' Toolbar and quick buttons forward with Nothing for sender and e, so the Feature handlers
     ''' they call must not read either argument.
     ''' </summary>
-    Private Sub tsbYYDJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbYYDJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbYYDJ.Click
         Feature1_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Feature2_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tsbCFFY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbCFFY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCFFY.Click
         Feature3_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tsbFYCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbFYCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbFYCX.Click
         Feature4_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tsbCYJZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbCYJZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCYJZ.Click
         Feature5_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRK.Click
         Feature1_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXS.Click
         Feature2_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTJ.Click
         Feature3_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDGYP.Click
         Feature5_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYXQ.Click
         Feature6_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKCCX.Click
         Feature7_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHY.Click
         Feature8_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuickFeature9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMLTJ.Click
         Feature9_Click(Nothing, Nothing)
     End Sub
 
@@ -123,7 +208,7 @@ Partial Public Class FrmMain
 
 #Region "帮助"
 
-    Private Sub 帮助主题ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 帮助主题ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 帮助主题ToolStripMenuItem.Click
         ' Relative name: looked up from the current working directory and opened through the
         ' shell's .chm association; a missing file throws here.
         Process.Start("help.chm")

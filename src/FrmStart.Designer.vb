@@ -18,4 +18,21 @@ Partial Class FrmStart
 
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents pgb As System.Windows.Forms.ProgressBar
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New ComponentModel.Container
+        Me.Timer1 = New Timer(Me.components)
+        Me.pgb = New ProgressBar With {.Dock = DockStyle.Bottom, .Height = 18}
+        Me.SuspendLayout()
+        Me.ClientSize = New Size(420, 220)
+        Me.FormBorderStyle = FormBorderStyle.None
+        Me.StartPosition = FormStartPosition.CenterScreen
+        Me.BackColor = System.Drawing.Color.SteelBlue
+        Me.Font = New Font(Me.Font.FontFamily, 18)
+        Me.ForeColor = System.Drawing.Color.White
+        Me.Text = "药品进销存系统"
+        Me.Controls.Add(Me.pgb)
+        Me.ResumeLayout(False)
+    End Sub
 End Class

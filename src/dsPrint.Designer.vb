@@ -87,9 +87,32 @@ Partial Public Class dsPrint
         Return False
     End Function
 
+    Public Sub New()
+        Me.InitClass()
+    End Sub
+
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Friend Overloads Sub InitVars()
         Me.InitVars(True)
+    End Sub
+
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
+        Me.tablerkd = CType(MyBase.Tables("rkd"), rkdDataTable)
+        If initTable AndAlso Me.tablerkd IsNot Nothing Then Me.tablerkd.InitVars()
+        Me.tableckd = CType(MyBase.Tables("ckd"), ckdDataTable)
+        If initTable AndAlso Me.tableckd IsNot Nothing Then Me.tableckd.InitVars()
+        Me.tabletjd = CType(MyBase.Tables("tjd"), tjdDataTable)
+        If initTable AndAlso Me.tabletjd IsNot Nothing Then Me.tabletjd.InitVars()
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "dsPrint"
+        Me.tablerkd = New rkdDataTable()
+        MyBase.Tables.Add(Me.tablerkd)
+        Me.tableckd = New ckdDataTable()
+        MyBase.Tables.Add(Me.tableckd)
+        Me.tabletjd = New tjdDataTable()
+        MyBase.Tables.Add(Me.tabletjd)
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -147,6 +170,47 @@ Partial Public Class dsPrint
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
             Me.InitVars
+        End Sub
+
+        Public Sub New()
+            Me.TableName = "rkd"
+            Me.InitClass()
+        End Sub
+
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
+        Friend Sub InitVars()
+            Me.column编码 = MyBase.Columns("编码")
+            Me.column名称 = MyBase.Columns("名称")
+            Me.column规格 = MyBase.Columns("规格")
+            Me.column单位 = MyBase.Columns("单位")
+            Me.column产地 = MyBase.Columns("产地")
+            Me.column批号 = MyBase.Columns("批号")
+            Me.column数量 = MyBase.Columns("数量")
+            Me.column有效期 = MyBase.Columns("有效期")
+            Me.column进价 = MyBase.Columns("进价")
+            Me.column零售价 = MyBase.Columns("零售价")
+            Me.column进价金额 = MyBase.Columns("进价金额")
+            Me.column零售金额 = MyBase.Columns("零售金额")
+            Me.column进销差价 = MyBase.Columns("进销差价")
+        End Sub
+
+        Private Sub InitClass()
+            Me.column编码 = MyBase.Columns.Add("编码", GetType(String))
+            Me.column名称 = MyBase.Columns.Add("名称", GetType(String))
+            Me.column规格 = MyBase.Columns.Add("规格", GetType(String))
+            Me.column单位 = MyBase.Columns.Add("单位", GetType(String))
+            Me.column产地 = MyBase.Columns.Add("产地", GetType(String))
+            Me.column批号 = MyBase.Columns.Add("批号", GetType(String))
+            Me.column数量 = MyBase.Columns.Add("数量", GetType(Decimal))
+            Me.column有效期 = MyBase.Columns.Add("有效期", GetType(String))
+            Me.column进价 = MyBase.Columns.Add("进价", GetType(Decimal))
+            Me.column零售价 = MyBase.Columns.Add("零售价", GetType(Decimal))
+            Me.column进价金额 = MyBase.Columns.Add("进价金额", GetType(Decimal))
+            Me.column零售金额 = MyBase.Columns.Add("零售金额", GetType(Decimal))
+            Me.column进销差价 = MyBase.Columns.Add("进销差价", GetType(Decimal))
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -308,6 +372,41 @@ Partial Public Class dsPrint
             Me.InitVars
         End Sub
 
+        Public Sub New()
+            Me.TableName = "ckd"
+            Me.InitClass()
+        End Sub
+
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
+        Friend Sub InitVars()
+            Me.column名称 = MyBase.Columns("名称")
+            Me.column规格 = MyBase.Columns("规格")
+            Me.column单位 = MyBase.Columns("单位")
+            Me.column产地 = MyBase.Columns("产地")
+            Me.column批号 = MyBase.Columns("批号")
+            Me.column有效期 = MyBase.Columns("有效期")
+            Me.column数量 = MyBase.Columns("数量")
+            Me.column售价 = MyBase.Columns("售价")
+            Me.column售价金额 = MyBase.Columns("售价金额")
+            Me.column备注 = MyBase.Columns("备注")
+        End Sub
+
+        Private Sub InitClass()
+            Me.column名称 = MyBase.Columns.Add("名称", GetType(String))
+            Me.column规格 = MyBase.Columns.Add("规格", GetType(String))
+            Me.column单位 = MyBase.Columns.Add("单位", GetType(String))
+            Me.column产地 = MyBase.Columns.Add("产地", GetType(String))
+            Me.column批号 = MyBase.Columns.Add("批号", GetType(String))
+            Me.column有效期 = MyBase.Columns.Add("有效期", GetType(String))
+            Me.column数量 = MyBase.Columns.Add("数量", GetType(Decimal))
+            Me.column售价 = MyBase.Columns.Add("售价", GetType(Decimal))
+            Me.column售价金额 = MyBase.Columns.Add("售价金额", GetType(Decimal))
+            Me.column备注 = MyBase.Columns.Add("备注", GetType(String))
+        End Sub
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public ReadOnly Property 名称Column() As Global.System.Data.DataColumn
             Get
@@ -448,6 +547,43 @@ Partial Public Class dsPrint
             Me.InitVars
         End Sub
 
+        Public Sub New()
+            Me.TableName = "tjd"
+            Me.InitClass()
+        End Sub
+
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
+        Friend Sub InitVars()
+            Me.column名称 = MyBase.Columns("名称")
+            Me.column规格 = MyBase.Columns("规格")
+            Me.column单位 = MyBase.Columns("单位")
+            Me.column厂商 = MyBase.Columns("厂商")
+            Me.column数量 = MyBase.Columns("数量")
+            Me.column原批发价 = MyBase.Columns("原批发价")
+            Me.column原零售价 = MyBase.Columns("原零售价")
+            Me.column现批发价 = MyBase.Columns("现批发价")
+            Me.column现零售价 = MyBase.Columns("现零售价")
+            Me.column批发损溢 = MyBase.Columns("批发损溢")
+            Me.column零售损溢 = MyBase.Columns("零售损溢")
+        End Sub
+
+        Private Sub InitClass()
+            Me.column名称 = MyBase.Columns.Add("名称", GetType(String))
+            Me.column规格 = MyBase.Columns.Add("规格", GetType(String))
+            Me.column单位 = MyBase.Columns.Add("单位", GetType(String))
+            Me.column厂商 = MyBase.Columns.Add("厂商", GetType(String))
+            Me.column数量 = MyBase.Columns.Add("数量", GetType(Decimal))
+            Me.column原批发价 = MyBase.Columns.Add("原批发价", GetType(Decimal))
+            Me.column原零售价 = MyBase.Columns.Add("原零售价", GetType(Decimal))
+            Me.column现批发价 = MyBase.Columns.Add("现批发价", GetType(Decimal))
+            Me.column现零售价 = MyBase.Columns.Add("现零售价", GetType(Decimal))
+            Me.column批发损溢 = MyBase.Columns.Add("批发损溢", GetType(Decimal))
+            Me.column零售损溢 = MyBase.Columns.Add("零售损溢", GetType(Decimal))
+        End Sub
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public ReadOnly Property 名称Column() As Global.System.Data.DataColumn
             Get
@@ -564,6 +700,8 @@ Partial Public Class dsPrint
     Partial Public Class rkdRowChangeEvent
         Inherits Global.System.EventArgs
         
+        Private eventRow As rkdRow
+
         Private eventAction As Global.System.Data.DataRowAction
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -588,6 +726,8 @@ Partial Public Class dsPrint
     Partial Public Class ckdRowChangeEvent
         Inherits Global.System.EventArgs
         
+        Private eventRow As ckdRow
+
         Private eventAction As Global.System.Data.DataRowAction
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -612,6 +752,8 @@ Partial Public Class dsPrint
     Partial Public Class tjdRowChangeEvent
         Inherits Global.System.EventArgs
         
+        Private eventRow As tjdRow
+
         Private eventAction As Global.System.Data.DataRowAction
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -627,5 +769,34 @@ Partial Public Class dsPrint
                 Return Me.eventAction
             End Get
         End Property
+    End Class
+    Public Delegate Sub rkdRowChangeEventHandler(ByVal sender As Object, ByVal e As rkdRowChangeEvent)
+
+    Public Delegate Sub ckdRowChangeEventHandler(ByVal sender As Object, ByVal e As ckdRowChangeEvent)
+
+    Public Delegate Sub tjdRowChangeEventHandler(ByVal sender As Object, ByVal e As tjdRowChangeEvent)
+
+    Partial Public Class rkdRow
+        Inherits Global.System.Data.DataRow
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+
+    Partial Public Class ckdRow
+        Inherits Global.System.Data.DataRow
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+
+    Partial Public Class tjdRow
+        Inherits Global.System.Data.DataRow
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
     End Class
 End Class

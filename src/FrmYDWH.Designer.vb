@@ -107,11 +107,11 @@ Partial Class FrmYDWH
         Me.StatusStrip1 = New StatusStrip
         Me.ToolStripStatusLabel1 = New ToolStripStatusLabel With {.Text = "状态："}
         Me.tslZT = New ToolStripStatusLabel
-        Me.SplitContainer1 = New SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 160}
+        Me.SplitContainer1 = New SplitContainer With {.Size = New Size(800, 500), .SplitterDistance = 160, .FixedPanel = FixedPanel.Panel1, .Dock = DockStyle.Fill}
         Me.txtFL = New TextBox With {.Dock = DockStyle.Top, .ReadOnly = True}
         Me.trwFL = New TreeView With {.Dock = DockStyle.Fill, .HideSelection = False}
         Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
-        Me.Panel1 = New Panel With {.Dock = DockStyle.Bottom, .Height = 190}
+        Me.Panel1 = New Panel With {.Dock = DockStyle.Bottom, .Height = 205}
         Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Fill, .Text = "药品信息"}
         Me.lblbm = New Label With {.Text = "编码：", .Location = New Point(8, 22), .AutoSize = True}
         Me.txtID = New TextBox With {.Location = New Point(70, 19), .Width = 110}
@@ -141,13 +141,13 @@ Partial Class FrmYDWH
         Me.cboTJ = New ComboBox With {.Location = New Point(70, 139), .Width = 110}
         Me.Label16 = New Label With {.Text = "条形码：", .Location = New Point(190, 142), .AutoSize = True}
         Me.txtTXM = New TextBox With {.Location = New Point(252, 139), .Width = 110}
-        Me.lblPFJ = New Label With {.Text = "批发价：", .Location = New Point(554, 22), .AutoSize = True}
-        Me.txtPFJ = New TextBox With {.Location = New Point(616, 19), .Width = 80}
-        Me.lblLSJ = New Label With {.Text = "零售价：", .Location = New Point(554, 52), .AutoSize = True}
-        Me.txtLSJ = New TextBox With {.Location = New Point(616, 49), .Width = 80}
-        Me.lblXX = New Label With {.Text = "库存下限：", .Location = New Point(554, 82), .AutoSize = True}
-        Me.txtXX = New TextBox With {.Location = New Point(616, 79), .Width = 80}
-        Me.lblInfo = New Label With {.Location = New Point(372, 142), .AutoSize = True, .ForeColor = Color.Red}
+        Me.lblPFJ = New Label With {.Text = "批发价：", .Location = New Point(372, 142), .AutoSize = True}
+        Me.txtPFJ = New TextBox With {.Location = New Point(434, 139), .Width = 110}
+        Me.lblLSJ = New Label With {.Text = "零售价：", .Location = New Point(8, 172), .AutoSize = True}
+        Me.txtLSJ = New TextBox With {.Location = New Point(70, 169), .Width = 110}
+        Me.lblXX = New Label With {.Text = "库存下限：", .Location = New Point(190, 172), .AutoSize = True}
+        Me.txtXX = New TextBox With {.Location = New Point(252, 169), .Width = 110}
+        Me.lblInfo = New Label With {.Location = New Point(372, 172), .AutoSize = True, .ForeColor = Color.Red}
         Me.Panel2 = New Panel With {.Dock = DockStyle.Right, .Width = 110}
         Me.lblZT = New Label With {.Location = New Point(10, 20), .AutoSize = True, .ForeColor = Color.Blue}
         Me.btnSave = New Button With {.Text = "保存", .Location = New Point(15, 60), .Width = 80}
@@ -161,7 +161,7 @@ Partial Class FrmYDWH
         Me.Panel1.Controls.AddRange(New Control() {Me.GroupBox1, Me.Panel2})
         Me.SplitContainer1.Panel1.Controls.AddRange(New Control() {Me.trwFL, Me.txtFL})
         Me.SplitContainer1.Panel2.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1})
-        Me.ClientSize = New Size(980, 560)
+        Me.ClientSize = New Size(900, 520)
         Me.Controls.AddRange(New Control() {Me.SplitContainer1, Me.StatusStrip1, Me.ToolStrip1})
         Me.Text = "药品档案管理"
         Me.ResumeLayout(False)

@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>What every test needs: a fresh database and answers to the program's modal boxes.</summary>
 Module UI
     Private ReadOnly settings As String = IO.Path.Combine(IO.Path.GetTempPath(), "part-tests-settings")
@@ -32,5 +34,18 @@ Module UI
             t.Stop()
         End Try
         Return seen
+    End Function
+
+    ''' <summary>Clicks a menu item of a new main window and returns the screen it opened.</summary>
+    Public Function Open(ByVal menuItem As String) As Form
+        Dim main As New FrmMain
+        main.Show()
+        Ctl(main, menuItem).PerformClick()
+        Return main.MdiChildren.Last
+    End Function
+
+    ''' <summary>A control of a screen by its name: the controls are Friend, out of late binding's reach.</summary>
+    Public Function Ctl(ByVal frm As Form, ByVal name As String) As Object
+        Return frm.GetType.GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
     End Function
 End Module

@@ -13,6 +13,7 @@ Partial Public Class Database
     Public Shared strPrint As String
     Public Shared IngHF As Int32
     Public Shared ingBJ As Int32
+    Friend Shared StrKey As String = "<REGISTRATION_KEY>"
     ''' <summary>
     ''' Startup runs in order: splash, company name, first-run defaults, licence check, login, then
     ''' the main window. Any exception is shown in a message box and startup ends.
@@ -57,70 +58,12 @@ Partial Public Class Database
             ' Only a 25-character stored code is checked. Any other length leaves blnReg False and
             ' startup continues unregistered.
             If GetSetting("TelveRenV5", "ypjxc", "注册码", 0).ToString.Length = 25 Then
-                Dim StrKey As String = "<REGISTRATION_KEY>"
                 Dim StrJQM As String = GetSetting("TelveRenV5", "ypjxc", "机器码", 0)
                 Dim StrJQM_New As String = db.MD5Str(StrKey).ToUpper
                 ' A stored machine code that differs stops startup here, before the login form
                 ' opens.
                 If StrJQM = StrJQM_New Then
-                    Dim tmpdw As String
-                    tmpdw = strDW
-                    Dim StrxAA As String = db.MD5Str(tmpdw).ToUpper
-                    Dim StrME As String
-                    StrME = db.MD5Str(StrKey).ToUpper & StrxAA
-                    StrME = StrReverse(StrME)
-                    Dim key1 As String
-                    Dim key2 As String
-                    Dim key3 As String
-                    Dim key4 As String
-                    ' key1 holds StrME's length converted to text, not a substring.
-                    key1 = StrME.Length
-                    key2 = Mid(StrME, 6, 26)
-                    key3 = Left(StrME, 5)
-                    key4 = Right(StrME, 36)
-                    Dim strFF As String
-                    strFF = key2 & key3 & key1 & key4
-                    Dim mAA As String
-                    mAA = db.MD5Str(strFF)
-                    Dim mxt1 As String
-                    Dim mxt2 As String
-                    Dim mxt3 As String
-                    Dim mxt4 As String
-                    mxt1 = Mid(mAA, 1, 5)
-                    mxt2 = Mid(mAA, 7, 12)
-                    mxt3 = Mid(mAA, 16, 26)
-                    mxt4 = Mid(mAA, 27, 38)
-
-                    Dim mOne As String
-                    mOne = Mid(mAA, 58, 62)
-
-                    '注册号
-                    Dim StrZCH2 As String
-                    Dim StrZCH As String
-                    StrZCH2 = mxt1 + mxt3 + mxt4 + mOne + mxt1
-                    StrZCH = db.MD5Str(StrZCH2).ToUpper
-                    '将注册码颠倒
-                    Dim mAAA As String
-                    mAAA = StrReverse(StrZCH)
-                    mAAA = db.MD5Str(mAAA).ToUpper
-
-                    Dim ma As String
-                    Dim mb As String
-                    Dim mc As String
-                    Dim md As String
-                    Dim me4 As String
-
-                    mAAA = db.MD5Str(mAAA).ToUpper
-
-                    ma = Mid(mAAA, 2, 5)
-                    mb = Mid(mAAA, 8, 5)
-                    mc = Mid(mAAA, 14, 5)
-                    md = Mid(mAAA, 20, 5)
-                    me4 = Mid(mAAA, 26, 5)
-                    Dim strMT As String
-                    ' Five 5-character slices give a 25-character code, matching the length test
-                    ' above.
-                    strMT = ma + mb + mc + md + me4
+                    Dim strMT As String = RegCode(strDW)
 
                     If strMT = GetSetting("TelveRenV5", "ypjxc", "注册码", 0).ToString Then
                         blnReg = True
@@ -241,6 +184,95 @@ Partial Public Class Database
         Next
         Return True
     End Function
+
+    ''' <summary>The 25-character registration code for a company name, as Main's check computes it.</summary>
+    Public Shared Function RegCode(ByVal strDW As String) As String
+        Dim db As New Database
+        Dim tmpdw As String
+        tmpdw = strDW
+        Dim StrxAA As String = db.MD5Str(tmpdw).ToUpper
+        Dim StrME As String
+        StrME = db.MD5Str(StrKey).ToUpper & StrxAA
+        StrME = StrReverse(StrME)
+        Dim key1 As String
+        Dim key2 As String
+        Dim key3 As String
+        Dim key4 As String
+        ' key1 holds StrME's length converted to text, not a substring.
+        key1 = StrME.Length
+        key2 = Mid(StrME, 6, 26)
+        key3 = Left(StrME, 5)
+        key4 = Right(StrME, 36)
+        Dim strFF As String
+        strFF = key2 & key3 & key1 & key4
+        Dim mAA As String
+        mAA = db.MD5Str(strFF)
+        Dim mxt1 As String
+        Dim mxt2 As String
+        Dim mxt3 As String
+        Dim mxt4 As String
+        mxt1 = Mid(mAA, 1, 5)
+        mxt2 = Mid(mAA, 7, 12)
+        mxt3 = Mid(mAA, 16, 26)
+        mxt4 = Mid(mAA, 27, 38)
+
+        Dim mOne As String
+        mOne = Mid(mAA, 58, 62)
+
+        '注册号
+        Dim StrZCH2 As String
+        Dim StrZCH As String
+        StrZCH2 = mxt1 + mxt3 + mxt4 + mOne + mxt1
+        StrZCH = db.MD5Str(StrZCH2).ToUpper
+        '将注册码颠倒
+        Dim mAAA As String
+        mAAA = StrReverse(StrZCH)
+        mAAA = db.MD5Str(mAAA).ToUpper
+
+        Dim ma As String
+        Dim mb As String
+        Dim mc As String
+        Dim md As String
+        Dim me4 As String
+
+        mAAA = db.MD5Str(mAAA).ToUpper
+
+        ma = Mid(mAAA, 2, 5)
+        mb = Mid(mAAA, 8, 5)
+        mc = Mid(mAAA, 14, 5)
+        md = Mid(mAAA, 20, 5)
+        me4 = Mid(mAAA, 26, 5)
+        Dim strMT As String
+        ' Five 5-character slices give a 25-character code, matching the length test
+        ' above.
+        strMT = ma + mb + mc + md + me4
+        Return strMT
+    End Function
+
+    ''' <summary>Copies the database file into the folder under a dated name and returns that name.</summary>
+    Public Function Backup(ByVal folder As String) As String
+        Dim file As String = IO.Path.Combine(folder, "ypjxc" & Now.ToString("yyyyMMddHHmmss") & ".mdb")
+        IO.File.Copy(Connection.DataSource, file, True)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Writes the grid's visible columns, with their header texts and in their order, to a .csv
+    ''' file (UTF-8 with BOM, so Excel reads the Chinese) chosen in a SaveFileDialog.
+    ''' </summary>
+    Public Sub ExportGrid(ByVal dgv As DataGridView)
+        Dim dlg As New SaveFileDialog With {.Filter = "CSV 文件 (*.csv)|*.csv", .FileName = dgv.FindForm.Text & ".csv"}
+        If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
+        Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+        Dim quote = Function(v As Object) """" & Convert.ToString(v).Replace("""", """""") & """"
+        Using w As New IO.StreamWriter(dlg.FileName, False, New Text.UTF8Encoding(True))
+            w.WriteLine(String.Join(",", cols.Select(Function(c) quote(c.HeaderText))))
+            For Each row As DataGridViewRow In dgv.Rows
+                w.WriteLine(String.Join(",", cols.Select(Function(c) quote(row.Cells(c.Index).Value))))
+            Next
+        End Using
+        MsgBox("已导出到：" & IO.Path.GetFullPath(dlg.FileName), MsgBoxStyle.Information, "导出")
+    End Sub
 
     Public Function GUIDcreate() As String
         Return Guid.NewGuid().ToString()

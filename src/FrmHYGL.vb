@@ -72,7 +72,7 @@ Public Class FrmHYGL
             End If
         End With
         Dim da As New OleDb.OleDbDataAdapter(sql, conn)
-        da.Fill(dd)
+        da.Fill(dt)
 
         da.Dispose()
     End Sub
@@ -174,6 +174,7 @@ Public Class FrmHYGL
     End Sub
 
     Private Sub tsbNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNew.Click
+        ZT = True
         Call [Empty]()
     End Sub
     ''' <summary>
@@ -243,11 +244,15 @@ Public Class FrmHYGL
     End Sub
 
     Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEdit.Click
+        Call dgvInfo_CurrentCellChanged(Nothing, Nothing)
+    End Sub
 
+    Private Sub tsbDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDel.Click
+        If db.DeleteItem("CustomerInfo", dgvInfo) Then dgvInfo.Rows.Remove(dgvInfo.CurrentRow)
     End Sub
 
     Private Sub tsbOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOut.Click
-
+        db.ExportGrid(dgvInfo)
     End Sub
 
 

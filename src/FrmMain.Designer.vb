@@ -242,7 +242,7 @@ Partial Class FrmMain
         Me.btnDGYP = New Button With {.Text = "待购药品", .Location = New Point(15, 138), .Size = New Size(120, 32)}
         Me.btnYXQ = New Button With {.Text = "效期预警", .Location = New Point(15, 180), .Size = New Size(120, 32)}
         Me.btnKCCX = New Button With {.Text = "库存查询", .Location = New Point(15, 222), .Size = New Size(120, 32)}
-        Me.btnHY = New Button With {.Text = "入库查询", .Location = New Point(15, 264), .Size = New Size(120, 32)}
+        Me.btnHY = New Button With {.Text = "会员管理", .Location = New Point(15, 264), .Size = New Size(120, 32)}
         Me.btnMLTJ = New Button With {.Text = "进销存报表", .Location = New Point(15, 306), .Size = New Size(120, 32)}
         Me.Timer1 = New Timer(Me.components) With {.Interval = 1000, .Enabled = True}
         Me.SuspendLayout()

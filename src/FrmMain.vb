@@ -36,6 +36,16 @@ Partial Public Class FrmMain
         控制面板ToolStripMenuItem.Checked = GetSetting("TelveRenV5", "ypjxc", "Tab", 1) = 1
     End Sub
 
+    Private Sub FrmMain_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' AutoBak (Main writes 1 on the first run) backs the database up into Backup beside the program.
+        If GetSetting("TelveRenV5", "ypjxc", "AutoBak", 0) = 1 Then
+            Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Backup")
+            IO.Directory.CreateDirectory(folder)
+            db = New Database
+            db.Backup(folder)
+        End If
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         tslTime.Text = Now.ToString
     End Sub

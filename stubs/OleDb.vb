@@ -14,7 +14,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ''' <summary>The file that Data Source= names, with / for \.</summary>
-        Friend ReadOnly Property DataSource() As String
+        Public ReadOnly Property DataSource() As String
             Get
                 For Each part As String In ConnectionString.Split(";"c)
                     Dim kv() As String = part.Split(New Char() {"="c}, 2)

@@ -23,7 +23,8 @@ Module UI
                                    If f.Modal AndAlso Not before.Contains(f) Then
                                        Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                        seen.Add(f.Text & ": " & If(msg Is Nothing, "", msg.GetValue(f)))
-                                       f.DialogResult = result
+                                       ' A file dialog takes its answer from its own accept button.
+                                       If result = DialogResult.OK AndAlso f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.DialogResult = result
                                    End If
                                Next
                            End Sub

@@ -256,6 +256,78 @@ Partial Public Class Database
         Return file
     End Function
 
+    ''' <summary>Runs the commands, each its SQL followed by its values, in one transaction: all or none.</summary>
+    Public Sub RunInOne(ByVal commands As List(Of Object()))
+        Using cn As OleDbConnection = Connection
+            cn.Open()
+            Dim tran As OleDbTransaction = cn.BeginTransaction()
+            Try
+                For Each c As Object() In commands
+                    Using cmd As New OleDbCommand(c(0), cn, tran)
+                        For Each v As Object In c.Skip(1)
+                            cmd.Parameters.AddWithValue("?", v)
+                        Next
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+                tran.Commit()
+            Catch
+                tran.Rollback()
+                Throw
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The next bill number of the day: prefix, date and a three-digit count.</summary>
+    Public Function NextNo(ByVal prefix As String, ByVal table As String) As String
+        Dim head As String = prefix & Today.ToString("yyyyMMdd")
+        Return head & (RunSelectSQL("SELECT DJH FROM " & table & " WHERE DJH LIKE ?", head & "%").Count + 1).ToString("000")
+    End Function
+
+    ''' <summary>An empty table of bill lines; the columns named in numbers hold numbers.</summary>
+    Public Function NewTable(ByVal cols As String, ByVal numbers As String) As DataTable
+        Dim dt As New DataTable
+        For Each c As String In cols.Split(","c)
+            dt.Columns.Add(c, If(numbers.Split(","c).Contains(c), GetType(Double), GetType(String)))
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>The sum of a column of the table, 0 for none.</summary>
+    Public Function Sum(ByVal dt As DataTable, ByVal col As String) As Double
+        Return Val(dt.Compute("SUM(" & col & ")", "").ToString)
+    End Function
+
+    ''' <summary>Pops up the drugs whose code or pinyin code starts with the text (their code last).</summary>
+    Public Sub FindDrugs(ByVal dgv As DataGridView, ByVal text As String)
+        FillGrid(dgv, RunSelectSQL("SELECT Name, GG, DW, CS, PZWH, PFJ, LSJ, ID FROM DrugInfo WHERE ID LIKE ? OR PY LIKE ? ORDER BY ID", text.Trim & "%", text.Trim & "%"), "名称", "规格", "单位", "生产厂家", "批准文号", "批发价", "零售价", "编码")
+        dgv.Visible = dgv.Rows.Count > 0
+        dgv.BringToFront()
+    End Sub
+
+    ''' <summary>The acceptance lists: packaging, conclusion, appearance, certificate, buyer, acceptor, storage.</summary>
+    Public Sub InitAcceptance(ByVal ParamArray cbos() As ComboBox)
+        Dim users() As Object = RunSelectSQL("SELECT Name FROM sys_User ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray
+        Dim lists()() As Object = {New Object() {"完好", "破损"}, New Object() {"合格", "不合格"}, New Object() {"良好", "一般", "差"}, New Object() {"有", "无"}, users, users, New Object() {"常温", "阴凉", "冷藏"}}
+        For i As Integer = 0 To cbos.Length - 1
+            cbos(i).Items.AddRange(lists(i))
+            cbos(i).SelectedIndex = 0
+        Next
+    End Sub
+
+    ''' <summary>The grid's visible columns, in their order and under their header texts, with its rows.</summary>
+    Public Function GridTable(ByVal dgv As DataGridView) As DataTable
+        Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+        Dim dt As New DataTable
+        For Each c In cols
+            dt.Columns.Add(c.HeaderText)
+        Next
+        For Each row As DataGridViewRow In dgv.Rows
+            dt.Rows.Add(cols.Select(Function(c) row.Cells(c.Index).Value).ToArray)
+        Next
+        Return dt
+    End Function
+
     ''' <summary>
     ''' Writes the grid's visible columns, with their header texts and in their order, to a .csv
     ''' file (UTF-8 with BOM, so Excel reads the Chinese) chosen in a SaveFileDialog.
@@ -263,15 +335,58 @@ Partial Public Class Database
     Public Sub ExportGrid(ByVal dgv As DataGridView)
         Dim dlg As New SaveFileDialog With {.Filter = "CSV 文件 (*.csv)|*.csv", .FileName = dgv.FindForm.Text & ".csv"}
         If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
-        Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+        Dim dt As DataTable = GridTable(dgv)
         Dim quote = Function(v As Object) """" & Convert.ToString(v).Replace("""", """""") & """"
         Using w As New IO.StreamWriter(dlg.FileName, False, New Text.UTF8Encoding(True))
-            w.WriteLine(String.Join(",", cols.Select(Function(c) quote(c.HeaderText))))
-            For Each row As DataGridViewRow In dgv.Rows
-                w.WriteLine(String.Join(",", cols.Select(Function(c) quote(row.Cells(c.Index).Value))))
+            w.WriteLine(String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) quote(c.ColumnName))))
+            For Each row As DataRow In dt.Rows
+                w.WriteLine(String.Join(",", row.ItemArray.Select(quote)))
             Next
         End Using
         MsgBox("已导出到：" & IO.Path.GetFullPath(dlg.FileName), MsgBoxStyle.Information, "导出")
+    End Sub
+
+    ''' <summary>Prints the grid's visible columns and rows under the screen's title.</summary>
+    Public Sub PrintGrid(ByVal dgv As DataGridView)
+        PrintTable(dgv.FindForm.Text, GridTable(dgv))
+    End Sub
+
+    ''' <summary>
+    ''' Prints a title line, then the table's columns and rows, over as many pages as it needs,
+    ''' on the default printer.
+    ''' </summary>
+    Public Sub PrintTable(ByVal title As String, ByVal dt As DataTable)
+        Dim row As Integer = 0
+        Dim doc As New Printing.PrintDocument With {.DocumentName = title}
+        doc.DefaultPageSettings.Landscape = dt.Columns.Count > 8
+        AddHandler doc.PrintPage,
+            Sub(sender As Object, e As Printing.PrintPageEventArgs)
+                Using f As New Font(FontFamily.GenericSansSerif, 8), ft As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
+                    ' Mono's printer graphics counts in points where Windows counts in hundredths of an inch.
+                    Dim k As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.72F)
+                    Dim r As New RectangleF(e.MarginBounds.X * k, e.MarginBounds.Y * k, e.MarginBounds.Width * k, e.MarginBounds.Height * k)
+                    Dim w As Single = r.Width / Math.Max(1, dt.Columns.Count)
+                    Dim h As Single = f.GetHeight(100 * k) + 4 * k
+                    Dim y As Single = r.Top
+                    Dim line = Sub(values As IEnumerable(Of Object))
+                                   Dim x As Single = r.Left
+                                   For Each v As Object In values
+                                       e.Graphics.DrawString(Convert.ToString(v), f, Brushes.Black, x, y)
+                                       x += w
+                                   Next
+                                   y += h
+                               End Sub
+                    e.Graphics.DrawString(title, ft, Brushes.Black, r.Left, y)
+                    y += ft.GetHeight(100 * k) + 8 * k
+                    line(dt.Columns.Cast(Of DataColumn).Select(Function(c) CObj(c.ColumnName)))
+                    Do While row < dt.Rows.Count AndAlso y + 2 * h <= r.Bottom
+                        line(dt.Rows(row).ItemArray)
+                        row += 1
+                    Loop
+                    e.HasMorePages = row < dt.Rows.Count
+                End Using
+            End Sub
+        doc.Print()
     End Sub
 
     Public Function GUIDcreate() As String

@@ -44,6 +44,10 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction With {.Inner = Inner.BeginTransaction()}
+        End Function
+
         Public Sub Close()
             If Inner IsNot Nothing Then Inner.Close()
             Inner = Nothing
@@ -51,6 +55,18 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Dispose() Implements IDisposable.Dispose
             Close()
+        End Sub
+    End Class
+
+    Public Class OleDbTransaction
+        Friend Inner As SqliteTransaction
+
+        Public Sub Commit()
+            Inner.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Inner.Rollback()
         End Sub
     End Class
 
@@ -69,6 +85,7 @@ Namespace Global.System.Data.OleDb
         Implements IDisposable
         Friend Inner As New SqliteCommand
         Public Connection As OleDbConnection
+        Public Transaction As OleDbTransaction
         Public ReadOnly Parameters As New OleDbParameterCollection With {.Inner = Inner.Parameters}
 
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
@@ -76,9 +93,15 @@ Namespace Global.System.Data.OleDb
             Me.Connection = connection
         End Sub
 
-        ''' <summary>Joins the command to the open SQLite connection.</summary>
+        Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
+            Me.New(sql, connection)
+            Me.Transaction = transaction
+        End Sub
+
+        ''' <summary>Joins the command to the open SQLite connection and its transaction.</summary>
         Friend Function Ready() As SqliteCommand
             Inner.Connection = Connection.Inner
+            If Transaction IsNot Nothing Then Inner.Transaction = Transaction.Inner
             Return Inner
         End Function
 

@@ -74,8 +74,7 @@ Public Class MemberTests
         frm.txtHY.Text = "z"
         Assert.True(frm.dgvName.Visible)
         Assert.Equal(1, frm.dgvName.Rows.Count)
-        frm.dgvName.CurrentCell = frm.dgvName.Rows(0).Cells(0)
-        Ctl(frm, "dgvName").GetType.GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.dgvName, {New DataGridViewCellEventArgs(0, 0)})
+        DoubleClick(frm.dgvName, 0)
         Assert.Equal("1001", frm.txtHY.Text)
         frm.dtpBegin1.Value = #3/1/2026#
         frm.dtpEnd1.Value = #3/31/2026#

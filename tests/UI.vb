@@ -4,8 +4,11 @@
 Module UI
     Private ReadOnly settings As String = IO.Path.Combine(IO.Path.GetTempPath(), "part-tests-settings")
 
-    ''' <summary>Points the program at a new database file and at settings of the tests' own.</summary>
+    ''' <summary>Closes the screens of the test before; points the program at a new database file and at settings of the tests' own.</summary>
     Public Sub NewDb()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Dispose()
+        Next
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", settings)
         Database.sConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString & ".mdb")
     End Sub
@@ -49,4 +52,15 @@ Module UI
     Public Function Ctl(ByVal frm As Form, ByVal name As String) As Object
         Return frm.GetType.GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
     End Function
+
+    ''' <summary>Presses a key in a control, as the keyboard would.</summary>
+    Public Sub Press(ByVal ctl As Control, ByVal key As Keys)
+        ctl.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Double-clicks a row of a grid.</summary>
+    Public Sub DoubleClick(ByVal dgv As DataGridView, ByVal row As Integer)
+        dgv.CurrentCell = dgv.Rows(row).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
 End Module

@@ -315,6 +315,35 @@ Partial Public Class Database
         Next
     End Sub
 
+    ''' <summary>A query screen starts on this month, its category box on "全部" and the categories.</summary>
+    Public Sub InitQuery(ByVal lb As ToolStripComboBox, ByVal dtpBegin As DateTimePicker, ByVal dtpEnd As DateTimePicker)
+        If lb IsNot Nothing Then
+            lb.Items.Add("全部")
+            lb.Items.AddRange(RunSelectSQL("SELECT Name FROM DrugClass ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+            lb.SelectedIndex = 0
+        End If
+        If dtpBegin IsNot Nothing Then
+            dtpBegin.Value = New Date(Today.Year, Today.Month, 1)
+            dtpEnd.Value = Today
+        End If
+    End Sub
+
+    ''' <summary>The columns and headers of the receipt queries.</summary>
+    Public Const InCols As String = "b.DJH, b.RQ, b.GY, d.YPID, y.Name, y.GG, y.DW, y.LB, d.PH, d.YXQ, d.SL, d.JJ, d.SL * d.JJ AS JJJE, d.SL * d.PFJ AS PFJE, d.SL * d.LSJ AS LSJE, d.SL * (d.LSJ - d.JJ) AS JXCJ"
+    Public Const InHeads As String = "单号,日期,供货单位,编码,名称,规格,单位,类别,批号,有效期,数量,进价,进价金额,批发金额,零售金额,进销差价"
+
+    ''' <summary>Lists the receipt lines (InBill, InBillDetail b and d, with the drug y) that meet the condition.</summary>
+    Public Function InLines(ByVal dgv As DataGridView, ByVal cols As String, ByVal heads As String, ByVal where As String, ByVal ParamArray values() As Object) As DataTable
+        Return FillGrid(dgv, RunSelectSQL("SELECT " & cols & " FROM (InBill b INNER JOIN InBillDetail d ON b.DJH = d.DJH) INNER JOIN DrugInfo y ON d.YPID = y.ID WHERE " & where & " ORDER BY b.RQ, b.DJH", values), heads.Split(","c))
+    End Function
+
+    ''' <summary>Shows the sums of the table's columns, given as pairs of label and column.</summary>
+    Public Sub ShowSums(ByVal dt As DataTable, ByVal ParamArray pairs() As Object)
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            pairs(i).Text = Format(Sum(dt, pairs(i + 1)), "0.00")
+        Next
+    End Sub
+
     ''' <summary>The grid's visible columns, in their order and under their header texts, with its rows.</summary>
     Public Function GridTable(ByVal dgv As DataGridView) As DataTable
         Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList

@@ -48,4 +48,45 @@ Partial Class FrmGYCX
     Friend WithEvents tstPH As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents tsbPH As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsl12 = New ToolStripLabel With {.Text = "供货单位："}
+        Me.tsbGY = New ToolStripComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.tsl8 = New ToolStripLabel With {.Text = "日期："}
+        Me.dtpBegin = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsl9 = New ToolStripLabel With {.Text = "至"}
+        Me.dtpEnd = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsbAll = New ToolStripButton With {.Text = "全部日期"}
+        Me.ToolStripSeparator4 = New ToolStripSeparator
+        Me.tlbPH = New ToolStripLabel With {.Text = "批号："}
+        Me.tstPH = New ToolStripTextBox
+        Me.tsbPH = New ToolStripButton With {.Text = "查批号"}
+        Me.ToolStripSeparator1 = New ToolStripSeparator
+        Me.tsbOut = New ToolStripButton With {.Text = "导出"}
+        Me.ToolStripSeparator2 = New ToolStripSeparator
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.StatusStrip1 = New StatusStrip
+        Me.tsl0 = New ToolStripStatusLabel
+        Me.tsl1 = New ToolStripStatusLabel With {.Text = "数量："}
+        Me.tslNum = New ToolStripStatusLabel
+        Me.tsl2 = New ToolStripStatusLabel With {.Text = "进价金额："}
+        Me.tslJJ = New ToolStripStatusLabel
+        Me.tsl3 = New ToolStripStatusLabel With {.Text = "批发金额："}
+        Me.tslPF = New ToolStripStatusLabel
+        Me.tsl4 = New ToolStripStatusLabel With {.Text = "零售金额："}
+        Me.tslJE = New ToolStripStatusLabel
+        Me.tsl5 = New ToolStripStatusLabel With {.Text = "进销差价："}
+        Me.tsl6 = New ToolStripStatusLabel
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsl12, Me.tsbGY, Me.tsl8, New ToolStripControlHost(Me.dtpBegin), Me.tsl9, New ToolStripControlHost(Me.dtpEnd), Me.tsbAll, Me.ToolStripSeparator4, Me.tlbPH, Me.tstPH, Me.tsbPH, Me.ToolStripSeparator1, Me.tsbOut, Me.ToolStripSeparator2, Me.tsbClose})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.tsl0, Me.tsl1, Me.tslNum, Me.tsl2, Me.tslJJ, Me.tsl3, Me.tslPF, Me.tsl4, Me.tslJE, Me.tsl5, Me.tsl6})
+        Me.ClientSize = New Size(860, 460)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "按供药单位查询"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

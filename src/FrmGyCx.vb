@@ -25,4 +25,35 @@ Public Class FrmGYCX
   Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
     Me.Close()
   End Sub
+
+  Private Sub FrmGYCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    DB.InitQuery(Nothing, dtpBegin, dtpEnd)
+    dtPhone = DB.RunSelectSQL("SELECT Name FROM SupplierInfo ORDER BY ID")
+    tsbGY.Items.AddRange(dtPhone.Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+  End Sub
+
+  Private Sub ShowLines(ByVal where As String, ByVal ParamArray values() As Object)
+    dtInfo = DB.InLines(dgvInfo, Database.InCols, Database.InHeads, where, values)
+    tsl0.Text = "共 " & dtInfo.Rows.Count & " 条"
+    DB.ShowSums(dtInfo, tslNum, "SL", tslJJ, "JJJE", tslPF, "PFJE", tslJE, "LSJE", tsl6, "JXCJ")
+  End Sub
+
+  ''' <summary>The chosen supplier's receipt lines of the dates.</summary>
+  Private Sub tsbGY_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGY.SelectedIndexChanged, dtpBegin.ValueChanged, dtpEnd.ValueChanged
+    If tsbGY.SelectedIndex < 0 Then Exit Sub
+    str = tsbGY.Text
+    ShowLines("b.GY = ? AND b.RQ >= ? AND b.RQ < ?", str, dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.AddDays(1).ToString("yyyy-MM-dd"))
+  End Sub
+
+  Private Sub tsbAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAll.Click
+    ShowLines("b.GY = ?", tsbGY.Text)
+  End Sub
+
+  Private Sub tsbPH_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbPH.Click
+    ShowLines("d.PH LIKE ?", "%" & tstPH.Text.Trim & "%")
+  End Sub
+
+  Private Sub tsbOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbOut.Click
+    DB.ExportGrid(dgvInfo)
+  End Sub
 End Class

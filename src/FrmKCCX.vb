@@ -10,7 +10,7 @@ Public Class FrmKCCX
     '用于记录类别名
     Dim strLB As String
 
-    Private Sub 菜单关闭事件(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 菜单关闭事件(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 
@@ -19,5 +19,35 @@ Public Class FrmKCCX
     ''' </summary>
     Shared Sub New()
         ZalbeRa.Startup()
+    End Sub
+
+    Private Sub FrmKCCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db.InitQuery(tsbLB, Nothing, Nothing)
+        Call tsbBegin_Click(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>The stock held that meets the condition, with the drug's names.</summary>
+    Private Sub ShowStock(ByVal where As String, ByVal ParamArray values() As Object)
+        view = db.RunSelectSQL("SELECT s.YPID, y.Name, y.GG, y.DW, y.LB, s.PH, s.YXQ, s.SL, s.JJ, s.SL * s.JJ AS JJJE, y.LSJ, s.SL * y.LSJ AS LSJE, s.GY FROM Stock s INNER JOIN DrugInfo y ON s.YPID = y.ID WHERE s.SL > 0 AND " & where & " ORDER BY s.YPID, s.YXQ", values)
+        dt = db.FillGrid(dgvInfo, view, "编码", "名称", "规格", "单位", "类别", "批号", "有效期", "数量", "进价", "进价金额", "零售价", "零售金额", "供货单位")
+        tsl0.Text = "共 " & dt.Rows.Count & " 条"
+        db.ShowSums(dt, tslNum, "SL", tslJJ, "JJJE", tslJE, "LSJE")
+    End Sub
+
+    Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
+        strLB = tsbLB.Text
+        ShowStock("(? = '全部' OR y.LB = ?)", strLB, strLB)
+    End Sub
+
+    Private Sub tsbAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAll.Click
+        ShowStock("1 = 1")
+    End Sub
+
+    Private Sub tsbPH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPH.Click
+        ShowStock("s.PH LIKE ?", "%" & txtPH.Text.Trim & "%")
+    End Sub
+
+    Private Sub tsbOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOut.Click
+        db.ExportGrid(dgvInfo)
     End Sub
 End Class

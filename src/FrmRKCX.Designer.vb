@@ -54,4 +54,48 @@ Partial Class FrmRKCX
     Friend WithEvents tstPH As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents tsbPH As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsbAll = New ToolStripButton With {.Text = "全部"}
+        Me.ToolStripSeparator4 = New ToolStripSeparator
+        Me.tslLB = New ToolStripLabel With {.Text = "类别："}
+        Me.tsbLB = New ToolStripComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.ToolStripSeparator3 = New ToolStripSeparator
+        Me.tsl8 = New ToolStripLabel With {.Text = "日期："}
+        Me.dtpBegin = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsl9 = New ToolStripLabel With {.Text = "至"}
+        Me.dtpEnd = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsbBegin = New ToolStripButton With {.Text = "查询"}
+        Me.ToolStripSeparator1 = New ToolStripSeparator
+        Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "批号："}
+        Me.tstPH = New ToolStripTextBox
+        Me.tsbPH = New ToolStripButton With {.Text = "查批号"}
+        Me.ToolStripSeparator5 = New ToolStripSeparator
+        Me.tsbOut = New ToolStripButton With {.Text = "导出"}
+        Me.ToolStripSeparator2 = New ToolStripSeparator
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.StatusStrip1 = New StatusStrip
+        Me.tsl0 = New ToolStripStatusLabel
+        Me.tsl1 = New ToolStripStatusLabel With {.Text = "数量："}
+        Me.tslNum = New ToolStripStatusLabel
+        Me.tsl2 = New ToolStripStatusLabel With {.Text = "进价金额："}
+        Me.tslJJ = New ToolStripStatusLabel
+        Me.tsl3 = New ToolStripStatusLabel With {.Text = "批发金额："}
+        Me.tslPF = New ToolStripStatusLabel
+        Me.tsl4 = New ToolStripStatusLabel With {.Text = "零售金额："}
+        Me.tslJE = New ToolStripStatusLabel
+        Me.tsl5 = New ToolStripStatusLabel With {.Text = "进销差价："}
+        Me.tsl6 = New ToolStripStatusLabel
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbAll, Me.ToolStripSeparator4, Me.tslLB, Me.tsbLB, Me.ToolStripSeparator3, Me.tsl8, New ToolStripControlHost(Me.dtpBegin), Me.tsl9, New ToolStripControlHost(Me.dtpEnd), Me.tsbBegin, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.tstPH, Me.tsbPH, Me.ToolStripSeparator5, Me.tsbOut, Me.ToolStripSeparator2, Me.tsbClose})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.tsl0, Me.tsl1, Me.tslNum, Me.tsl2, Me.tslJJ, Me.tsl3, Me.tslPF, Me.tsl4, Me.tslJE, Me.tsl5, Me.tsl6})
+        Me.ClientSize = New Size(860, 460)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "入库单查询"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

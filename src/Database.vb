@@ -337,6 +337,11 @@ Partial Public Class Database
         Return FillGrid(dgv, RunSelectSQL("SELECT " & cols & " FROM (InBill b INNER JOIN InBillDetail d ON b.DJH = d.DJH) INNER JOIN DrugInfo y ON d.YPID = y.ID WHERE " & where & " ORDER BY b.RQ, b.DJH", values), heads.Split(","c))
     End Function
 
+    ''' <summary>Lists the stock held (Stock s with the drug y) that meets the condition.</summary>
+    Public Function StockLines(ByVal dgv As DataGridView, ByVal where As String, ByVal ParamArray values() As Object) As DataTable
+        Return FillGrid(dgv, RunSelectSQL("SELECT s.YPID, y.Name, y.GG, y.DW, y.LB, s.PH, s.YXQ, s.SL, s.JJ, s.SL * s.JJ AS JJJE, y.LSJ, s.SL * y.LSJ AS LSJE, s.GY FROM Stock s INNER JOIN DrugInfo y ON s.YPID = y.ID WHERE s.SL > 0 AND " & where & " ORDER BY s.YXQ, s.YPID", values), "编码", "名称", "规格", "单位", "类别", "批号", "有效期", "数量", "进价", "进价金额", "零售价", "零售金额", "供货单位")
+    End Function
+
     ''' <summary>Shows the sums of the table's columns, given as pairs of label and column.</summary>
     Public Sub ShowSums(ByVal dt As DataTable, ByVal ParamArray pairs() As Object)
         For i As Integer = 0 To pairs.Length - 1 Step 2

@@ -28,8 +28,7 @@ Public Class FrmKCCX
 
     ''' <summary>The stock held that meets the condition, with the drug's names.</summary>
     Private Sub ShowStock(ByVal where As String, ByVal ParamArray values() As Object)
-        view = db.RunSelectSQL("SELECT s.YPID, y.Name, y.GG, y.DW, y.LB, s.PH, s.YXQ, s.SL, s.JJ, s.SL * s.JJ AS JJJE, y.LSJ, s.SL * y.LSJ AS LSJE, s.GY FROM Stock s INNER JOIN DrugInfo y ON s.YPID = y.ID WHERE s.SL > 0 AND " & where & " ORDER BY s.YPID, s.YXQ", values)
-        dt = db.FillGrid(dgvInfo, view, "编码", "名称", "规格", "单位", "类别", "批号", "有效期", "数量", "进价", "进价金额", "零售价", "零售金额", "供货单位")
+        dt = db.StockLines(dgvInfo, where, values)
         tsl0.Text = "共 " & dt.Rows.Count & " 条"
         db.ShowSums(dt, tslNum, "SL", tslJJ, "JJJE", tslJE, "LSJE")
     End Sub

@@ -39,4 +39,37 @@
     Friend WithEvents tsl3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents chkLB As System.Windows.Forms.CheckBox
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsbBegin = New ToolStripButton With {.Text = "查询"}
+        Me.ToolStripSeparator1 = New ToolStripSeparator
+        Me.tsbOut = New ToolStripButton With {.Text = "导出"}
+        Me.tsbPrint = New ToolStripButton With {.Text = "打印"}
+        Me.ToolStripSeparator2 = New ToolStripSeparator
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Top, .Height = 55}
+        Me.lblDate = New Label With {.Text = "效期从：", .Location = New Point(10, 23), .AutoSize = True}
+        Me.dtpBegin = New DateTimePicker With {.Location = New Point(70, 20), .Width = 115, .Format = DateTimePickerFormat.Short}
+        Me.lblD = New Label With {.Text = "至", .Location = New Point(192, 23), .AutoSize = True}
+        Me.dtpEnd = New DateTimePicker With {.Location = New Point(215, 20), .Width = 115, .Format = DateTimePickerFormat.Short}
+        Me.chkLB = New CheckBox With {.Text = "类别：", .Location = New Point(350, 21), .AutoSize = True}
+        Me.cboLB = New ComboBox With {.Location = New Point(420, 20), .Width = 120, .DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.StatusStrip1 = New StatusStrip
+        Me.tsl0 = New ToolStripStatusLabel
+        Me.tsl1 = New ToolStripStatusLabel With {.Text = "数量："}
+        Me.tslNum = New ToolStripStatusLabel
+        Me.tsl2 = New ToolStripStatusLabel With {.Text = "进价金额："}
+        Me.tslJE = New ToolStripStatusLabel
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbBegin, Me.ToolStripSeparator1, Me.tsbOut, Me.tsbPrint, Me.ToolStripSeparator2, Me.tsbClose})
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd, Me.chkLB, Me.cboLB})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.tsl0, Me.tsl1, Me.tslNum, Me.tsl2, Me.tslJE})
+        Me.ClientSize = New Size(860, 460)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "效期预警"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

@@ -20,4 +20,26 @@ Public Class FrmXQYJ
 
 #End Region
 
+    Private Sub FrmXQYJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dtpBegin.Value = Today
+        dtpEnd.Value = Today.AddMonths(3)
+        cboLB.Items.AddRange(MyDatabase.RunSelectSQL("SELECT Name FROM DrugClass ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+        Call tsbBegin_Click(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>The stock whose expiry falls in the dates, in the ticked category, nearest expiry first.</summary>
+    Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
+        SortField = IIf(chkLB.Checked, cboLB.Text, "全部")
+        MyInitDS = MyDatabase.StockLines(dgvInfo, "s.YXQ >= ? AND s.YXQ <= ? AND (? = '全部' OR y.LB = ?)", dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.ToString("yyyy-MM-dd"), SortField, SortField)
+        tsl0.Text = "共 " & MyInitDS.Rows.Count & " 条"
+        MyDatabase.ShowSums(MyInitDS, tslNum, "SL", tslJE, "JJJE")
+    End Sub
+
+    Private Sub tsbOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOut.Click
+        MyDatabase.ExportGrid(dgvInfo)
+    End Sub
+
+    Private Sub tsbPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPrint.Click
+        MyDatabase.PrintGrid(dgvInfo)
+    End Sub
 End Class

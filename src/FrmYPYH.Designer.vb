@@ -33,4 +33,35 @@ Partial Class FrmYPYH
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents proJD As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsbAll = New ToolStripButton With {.Text = "全部"}
+        Me.ToolStripSeparator4 = New ToolStripSeparator
+        Me.tslLB = New ToolStripLabel With {.Text = "类别："}
+        Me.tsbLB = New ToolStripComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.ToolStripSeparator3 = New ToolStripSeparator
+        Me.tsbBegin = New ToolStripButton With {.Text = "查询"}
+        Me.ToolStripSeparator1 = New ToolStripSeparator
+        Me.tsbYH = New ToolStripButton With {.Text = "养护"}
+        Me.proJD = New ToolStripProgressBar
+        Me.ToolStripSeparator5 = New ToolStripSeparator
+        Me.tsbOut = New ToolStripButton With {.Text = "导出"}
+        Me.ToolStripSeparator2 = New ToolStripSeparator
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.StatusStrip1 = New StatusStrip
+        Me.tsl0 = New ToolStripStatusLabel With {.Text = "记录数："}
+        Me.tslNum = New ToolStripStatusLabel
+        Me.tsl2 = New ToolStripStatusLabel
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbAll, Me.ToolStripSeparator4, Me.tslLB, Me.tsbLB, Me.ToolStripSeparator3, Me.tsbBegin, Me.ToolStripSeparator1, Me.tsbYH, Me.proJD, Me.ToolStripSeparator5, Me.tsbOut, Me.ToolStripSeparator2, Me.tsbClose})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.tsl0, Me.tslNum, Me.tsl2})
+        Me.ClientSize = New Size(860, 460)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "药品养护"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

@@ -337,6 +337,25 @@ Partial Public Class Database
         Return FillGrid(dgv, RunSelectSQL("SELECT " & cols & " FROM (InBill b INNER JOIN InBillDetail d ON b.DJH = d.DJH) INNER JOIN DrugInfo y ON d.YPID = y.ID WHERE " & where & " ORDER BY b.RQ, b.DJH", values), heads.Split(","c))
     End Function
 
+    ''' <summary>The columns and headers of the acceptance records.</summary>
+    Public Const YSCols As String = "b.RQ, b.GY, y.Name, y.GG, y.CS, d.PZWH, d.PH, d.YXQ, d.SL, d.BZ, d.WGZL, d.HGZ, d.YSJL, d.YSR"
+    Public Const YSHeads As String = "验收日期,供货单位,品名,规格,生产厂家,批准文号,批号,有效期,数量,包装,外观质量,合格证,验收结论,验收人"
+
+    ''' <summary>The receipt lines of the dates and the category ("全部" for every one).</summary>
+    Public Function InLinesOf(ByVal dgv As DataGridView, ByVal cols As String, ByVal heads As String, ByVal lb As String, ByVal dBegin As Date, ByVal dEnd As Date) As DataTable
+        Return InLines(dgv, cols, heads, "b.RQ >= ? AND b.RQ < ? AND (? = '全部' OR y.LB = ?)", dBegin.ToString("yyyy-MM-dd"), dEnd.AddDays(1).ToString("yyyy-MM-dd"), lb, lb)
+    End Function
+
+    ''' <summary>Starts the category box on the first category whose name holds the word, where there is one.</summary>
+    Public Sub SelectKind(ByVal lb As ToolStripComboBox, ByVal word As String)
+        For i As Integer = 0 To lb.Items.Count - 1
+            If lb.Items(i).ToString.Contains(word) Then
+                lb.SelectedIndex = i
+                Exit For
+            End If
+        Next
+    End Sub
+
     ''' <summary>Lists the stock held (Stock s with the drug y) that meets the condition.</summary>
     Public Function StockLines(ByVal dgv As DataGridView, ByVal where As String, ByVal ParamArray values() As Object) As DataTable
         Return FillGrid(dgv, RunSelectSQL("SELECT s.YPID, y.Name, y.GG, y.DW, y.LB, s.PH, s.YXQ, s.SL, s.JJ, s.SL * s.JJ AS JJJE, y.LSJ, s.SL * y.LSJ AS LSJE, s.GY FROM Stock s INNER JOIN DrugInfo y ON s.YPID = y.ID WHERE s.SL > 0 AND " & where & " ORDER BY s.YXQ, s.YPID", values), "编码", "名称", "规格", "单位", "类别", "批号", "有效期", "数量", "进价", "进价金额", "零售价", "零售金额", "供货单位")

@@ -38,4 +38,35 @@ Partial Class FrmGSPQX
     Friend WithEvents dtpEnd As System.Windows.Forms.DateTimePicker
     Friend WithEvents tsl2 As System.Windows.Forms.ToolStripStatusLabel
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New ToolStrip
+        Me.tsbAll = New ToolStripButton With {.Text = "全部"}
+        Me.ToolStripSeparator4 = New ToolStripSeparator
+        Me.tslLB = New ToolStripLabel With {.Text = "类别："}
+        Me.tsbLB = New ToolStripComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.ToolStripSeparator3 = New ToolStripSeparator
+        Me.tsl8 = New ToolStripLabel With {.Text = "日期："}
+        Me.dtpBegin = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsl9 = New ToolStripLabel With {.Text = "至"}
+        Me.dtpEnd = New DateTimePicker With {.Width = 110, .Format = DateTimePickerFormat.Short}
+        Me.tsbBegin = New ToolStripButton With {.Text = "查询"}
+        Me.ToolStripSeparator1 = New ToolStripSeparator
+        Me.tsbOut = New ToolStripButton With {.Text = "导出"}
+        Me.tsbPrint = New ToolStripButton With {.Text = "打印"}
+        Me.ToolStripSeparator2 = New ToolStripSeparator
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.StatusStrip1 = New StatusStrip
+        Me.tsl0 = New ToolStripStatusLabel With {.Text = "记录数："}
+        Me.tslNum = New ToolStripStatusLabel
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.SuspendLayout()
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbAll, Me.ToolStripSeparator4, Me.tslLB, Me.tsbLB, Me.ToolStripSeparator3, Me.tsl8, New ToolStripControlHost(Me.dtpBegin), Me.tsl9, New ToolStripControlHost(Me.dtpEnd), Me.tsbBegin, Me.ToolStripSeparator1, Me.tsbOut, Me.tsbPrint, Me.ToolStripSeparator2, Me.tsbClose})
+        Me.StatusStrip1.Items.AddRange(New ToolStripItem() {Me.tsl0, Me.tslNum})
+        Me.ClientSize = New Size(900, 460)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.StatusStrip1, Me.ToolStrip1})
+        Me.Text = "医疗器械验收台帐"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

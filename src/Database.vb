@@ -243,8 +243,7 @@ Partial Public Class Database
         md = Mid(mAAA, 20, 5)
         me4 = Mid(mAAA, 26, 5)
         Dim strMT As String
-        ' Five 5-character slices give a 25-character code, matching the length test
-        ' above.
+        ' Five 5-character slices give a 25-character code, matching Main's length test.
         strMT = ma + mb + mc + md + me4
         Return strMT
     End Function

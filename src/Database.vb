@@ -123,17 +123,9 @@ Partial Public Class Database
     End Function
 
     ''' <summary>Runs an INSERT, UPDATE or DELETE with its values as ? parameters.</summary>
-    Public Function RunSQL(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
-        Using cn As OleDbConnection = Connection
-            cn.Open()
-            Using cmd As New OleDbCommand(sql, cn)
-                For Each v As Object In values
-                    cmd.Parameters.AddWithValue("?", v)
-                Next
-                Return cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Function
+    Public Sub RunSQL(ByVal sql As String, ByVal ParamArray values() As Object)
+        RunInOne(New List(Of Object()) From {New Object() {sql}.Concat(values).ToArray})
+    End Sub
 
     ''' <summary>Shows the rows in a grid under the given headers and returns their table.</summary>
     Public Function FillGrid(ByVal dgv As DataGridView, ByVal dv As DataView, ByVal ParamArray heads() As String) As DataTable

@@ -129,12 +129,22 @@ Partial Public Class Database
 
     ''' <summary>Shows the rows in a grid under the given headers and returns their table.</summary>
     Public Function FillGrid(ByVal dgv As DataGridView, ByVal dv As DataView, ByVal ParamArray heads() As String) As DataTable
-        dgv.DataSource = dv.Table
         For i As Integer = 0 To heads.Length - 1
-            dgv.Columns(i).HeaderText = heads(i)
+            dv.Table.Columns(i).Caption = heads(i)
         Next
+        RemoveHandler dgv.DataBindingComplete, AddressOf KeepHeads
+        AddHandler dgv.DataBindingComplete, AddressOf KeepHeads
+        dgv.DataSource = dv.Table
+        KeepHeads(dgv, Nothing)
         Return dv.Table
     End Function
+
+    ''' <summary>Heads the grid's columns with its table's captions, also when Mono builds them again on first showing.</summary>
+    Private Shared Sub KeepHeads(ByVal sender As Object, ByVal e As EventArgs)
+        For Each c As DataGridViewColumn In sender.Columns
+            c.HeaderText = sender.DataSource.Columns(c.DataPropertyName).Caption
+        Next
+    End Sub
 
     ''' <summary>
     ''' Saves one record of a list whose first two columns are its code (ID) and name: refuses an

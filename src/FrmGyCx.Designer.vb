@@ -62,6 +62,7 @@ Partial Class FrmGYCX
         Me.ToolStripSeparator4 = New ToolStripSeparator
         Me.tlbPH = New ToolStripLabel With {.Text = "批号："}
         Me.tstPH = New ToolStripTextBox
+        Me.tstPH.Control.MinimumSize = New Size(100, 0)
         Me.tsbPH = New ToolStripButton With {.Text = "查批号"}
         Me.ToolStripSeparator1 = New ToolStripSeparator
         Me.tsbOut = New ToolStripButton With {.Text = "导出"}

@@ -43,6 +43,7 @@ Partial Class FrmKCCX
         Me.ToolStripSeparator1 = New ToolStripSeparator
         Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "批号："}
         Me.txtPH = New ToolStripTextBox
+        Me.txtPH.Control.MinimumSize = New Size(100, 0)
         Me.tsbPH = New ToolStripButton With {.Text = "查批号"}
         Me.tsbOut = New ToolStripButton With {.Text = "导出"}
         Me.ToolStripSeparator2 = New ToolStripSeparator

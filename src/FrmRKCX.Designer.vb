@@ -71,6 +71,7 @@ Partial Class FrmRKCX
         Me.ToolStripSeparator1 = New ToolStripSeparator
         Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "批号："}
         Me.tstPH = New ToolStripTextBox
+        Me.tstPH.Control.MinimumSize = New Size(100, 0)
         Me.tsbPH = New ToolStripButton With {.Text = "查批号"}
         Me.ToolStripSeparator5 = New ToolStripSeparator
         Me.tsbOut = New ToolStripButton With {.Text = "导出"}

@@ -100,6 +100,7 @@ Partial Class FrmYDWH
         Me.ToolStripSeparator1 = New ToolStripSeparator
         Me.tslPY = New ToolStripLabel With {.Text = "拼音码/名称："}
         Me.tsbPY = New ToolStripTextBox
+        Me.tsbPY.Control.MinimumSize = New Size(100, 0)
         Me.tsbCX = New ToolStripButton With {.Text = "查询"}
         Me.tsbBr = New ToolStripButton With {.Text = "浏览"}
         Me.ToolStripSeparator2 = New ToolStripSeparator

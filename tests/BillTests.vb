@@ -51,6 +51,14 @@ Public Class BillTests
     End Sub
 
     <Fact>
+    Public Sub FirstPopUpShowsItsHeaders()
+        Dim frm = CType(Open("MnuRK"), FrmYPRK)
+        frm.btnOpen.PerformClick()
+        Application.DoEvents()
+        Assert.Equal({"供货单位", "拼音码", "电话"}, frm.dgvName.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+    End Sub
+
+    <Fact>
     Public Sub ReceiptRefusesABadLineAndABillWithoutSupplierOrLines()
         Dim frm = CType(Open("MnuRK"), FrmYPRK)
         Assert.Contains("录入药品", Answer(Sub() frm.tsbSave.PerformClick()).Single)

@@ -133,7 +133,7 @@ Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.Even
 
     Private Sub tsbDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDel.Click
         If dgvInfo.CurrentRow Is Nothing Then Exit Sub
-        dgvInfo.Rows.Remove(dgvInfo.CurrentRow)
+        dt.Rows.Remove(dgvInfo.CurrentRow.DataBoundItem.Row)
         Call ClearLine()
     End Sub
 

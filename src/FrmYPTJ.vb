@@ -79,7 +79,7 @@ Partial Public Class FrmYPTJ
 
     Private Sub tsbDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDel.Click
         If dgvInfo.CurrentRow Is Nothing Then Exit Sub
-        dgvInfo.Rows.Remove(dgvInfo.CurrentRow)
+        dt.Rows.Remove(dgvInfo.CurrentRow.DataBoundItem.Row)
         Call ClearLine()
     End Sub
 

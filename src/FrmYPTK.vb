@@ -120,6 +120,7 @@ Partial Class FrmYPTK
             End If
         Next
         Dim held As Double = dvYP.Table.Rows.Cast(Of DataRow).Where(Function(r) r("PH").ToString = txtPH.Text).Sum(Function(r) CDbl(r("SL")))
+        held -= dtInfo.Rows.Cast(Of DataRow).Where(Function(r) r("YPID") = txtYP.Text AndAlso r("PH") = txtPH.Text.Trim).Sum(Function(r) CDbl(r("SL")))
         If Val(txtNum.Text) > held Then
             MsgBox("退货数量超过该批号的库存 " & held & "！", MsgBoxStyle.Exclamation, "提示")
             txtNum.Focus()
@@ -132,7 +133,7 @@ Partial Class FrmYPTK
 
     Private Sub tsbDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDel.Click
         If dgvInfo.CurrentRow Is Nothing Then Exit Sub
-        dgvInfo.Rows.Remove(dgvInfo.CurrentRow)
+        dtInfo.Rows.Remove(dgvInfo.CurrentRow.DataBoundItem.Row)
         Call ClearLine()
     End Sub
 

@@ -51,6 +51,18 @@ Public Class BillTests
     End Sub
 
     <Fact>
+    Public Sub ReceiptLineRemovedBeforeSavingIsNotSaved()
+        Dim frm = Receive()
+        frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(1).Cells(0)
+        frm.tsbDel.PerformClick()
+        Assert.Equal("2", frm.tslSum.Text)
+        Assert.Equal("86.00", frm.tslJJ.Text)
+        Answer(Sub() frm.tsbSave.PerformClick())
+        Assert.Equal("001,B1,10;001,B2,4", Stock())
+        Assert.Equal(2, db.RunSelectSQL("SELECT YPID FROM InBillDetail").Count)
+    End Sub
+
+    <Fact>
     Public Sub FirstPopUpShowsItsHeaders()
         Dim frm = CType(Open("MnuRK"), FrmYPRK)
         frm.btnOpen.PerformClick()
@@ -84,6 +96,11 @@ Public Class BillTests
         Assert.Contains("超过", Answer(Sub() Press(frm.txtNum, Keys.Enter)).Single)
         frm.txtNum.Text = "3"
         Assert.Empty(Answer(Sub() Press(frm.txtNum, Keys.Enter)))
+        frm.txtYP.Text = "001"
+        DoubleClick(frm.dgvName, 0)
+        DoubleClick(frm.dgvYP, 0)
+        frm.txtNum.Text = "8"
+        Assert.Contains("超过", Answer(Sub() Press(frm.txtNum, Keys.Enter)).Single)
         Answer(Sub() frm.tsbSave.PerformClick())
         Assert.Equal("001,B1,7;001,B2,4;002,K1,5", Stock())
         Assert.Equal(1, db.RunSelectSQL("SELECT DJH FROM BackBill").Count)

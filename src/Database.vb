@@ -369,7 +369,7 @@ Partial Public Class Database
         Next
     End Sub
 
-    ''' <summary>The grid's visible columns, in their order and under their header texts, with its rows.</summary>
+    ''' <summary>The grid's visible columns, in their order and under their header texts, with its rows as the grid shows them.</summary>
     Public Function GridTable(ByVal dgv As DataGridView) As DataTable
         Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
         Dim dt As New DataTable
@@ -377,7 +377,7 @@ Partial Public Class Database
             dt.Columns.Add(c.HeaderText)
         Next
         For Each row As DataGridViewRow In dgv.Rows
-            dt.Rows.Add(cols.Select(Function(c) row.Cells(c.Index).Value).ToArray)
+            dt.Rows.Add(cols.Select(Function(c) row.Cells(c.Index).FormattedValue).ToArray)
         Next
         Return dt
     End Function
@@ -406,8 +406,8 @@ Partial Public Class Database
     End Sub
 
     ''' <summary>
-    ''' Prints a title line, then the table's columns and rows, over as many pages as it needs,
-    ''' on the default printer.
+    ''' Prints a title line, then the table's columns and rows, each value cut at its column's edge,
+    ''' over as many pages as it needs, on the default printer.
     ''' </summary>
     Public Sub PrintTable(ByVal title As String, ByVal dt As DataTable)
         Dim row As Integer = 0
@@ -415,9 +415,10 @@ Partial Public Class Database
         doc.DefaultPageSettings.Landscape = dt.Columns.Count > 8
         AddHandler doc.PrintPage,
             Sub(sender As Object, e As Printing.PrintPageEventArgs)
-                Using f As New Font(FontFamily.GenericSansSerif, 8), ft As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
-                    ' Mono's printer graphics counts in points where Windows counts in hundredths of an inch.
-                    Dim k As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.72F)
+                ' Mono's printer graphics counts in points where Windows counts in hundredths of an inch,
+                ' and draws a font a third larger than its size.
+                Dim k As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.72F)
+                Using f As New Font(FontFamily.GenericSansSerif, If(k = 1, 8, 6)), ft As New Font(FontFamily.GenericSansSerif, If(k = 1, 14, 10.5F), FontStyle.Bold)
                     Dim r As New RectangleF(e.MarginBounds.X * k, e.MarginBounds.Y * k, e.MarginBounds.Width * k, e.MarginBounds.Height * k)
                     Dim w As Single = r.Width / Math.Max(1, dt.Columns.Count)
                     Dim h As Single = f.GetHeight(100 * k) + 4 * k
@@ -425,7 +426,12 @@ Partial Public Class Database
                     Dim line = Sub(values As IEnumerable(Of Object))
                                    Dim x As Single = r.Left
                                    For Each v As Object In values
-                                       e.Graphics.DrawString(Convert.ToString(v), f, Brushes.Black, x, y)
+                                       ' Cut by measuring: Mono's printer graphics clips in other units than it draws text.
+                                       Dim s As String = Convert.ToString(v)
+                                       Do While s <> "" AndAlso e.Graphics.MeasureString(s, f).Width > w
+                                           s = s.Remove(s.Length - 1)
+                                       Loop
+                                       e.Graphics.DrawString(s, f, Brushes.Black, x, y)
                                        x += w
                                    Next
                                    y += h

@@ -41,4 +41,11 @@ Public Class GspTests
         Assert.Equal(3, ys.dgvYS.Rows.Count)
         Assert.Equal(2.0, CDbl(ys.dgvYS.Rows(0).Cells("NUM").Value))
     End Sub
+
+    <Fact>
+    Public Sub PrintedAndExportedDatesAreAsTheGridShowsThem()
+        Dim ys = CType(Open("药品验收记录ToolStripMenuItem"), FrmGSPYS)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), ys.dgvInfo.Rows(0).Cells(0).FormattedValue)
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), New Database().GridTable(ys.dgvInfo).Rows(0)("验收日期"))
+    End Sub
 End Class

@@ -167,6 +167,8 @@ Public Class FrmHYGL
             End With
 
             MsgBox("新客户信息保存完毕！", MsgBoxStyle.Information, "成功")
+            ' The grid row takes the saved values, as the added row does.
+            dt.Rows.Cast(Of DataRow).First(Function(r) r("ID").ToString = ID).ItemArray = New Object() {txtKH.Text, txtName.Text, cboSex.Text, txtAge.Text, txtSFZ.Text, txtTel.Text, txtPY.Text, txtDZ.Text, txtBZ.Text, cboJB.Text, txtJBQK.Text, txtJF.Text, ID}
         End If
         ' Disabling Save also disables New through EnabledChanged. Any later edit enables both
         ' again.

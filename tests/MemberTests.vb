@@ -41,6 +41,25 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub AnEditedMemberShowsAtOnceAndTheNextEditKeepsIt()
+        Dim frm = CType(Open("会员管理ToolStripMenuItem"), FrmHYGL)
+        AddMember(frm, "1001", "张三")
+        AddMember(frm, "1002", "李四")
+        frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(1).Cells(0)
+        frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(0).Cells(0)
+        frm.txtName.Text = "张三丰"
+        frm.txtTel.Text = "13800000000"
+        Answer(Sub() frm.btnSave.PerformClick())
+        Assert.Equal("张三丰", frm.dgvInfo.Rows(0).Cells(1).Value)
+        frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(1).Cells(0)
+        frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(0).Cells(0)
+        Assert.Equal("13800000000", frm.txtTel.Text)
+        frm.txtJF.Text = "50"
+        Answer(Sub() frm.btnSave.PerformClick())
+        Assert.Equal("张三丰,13800000000,50", String.Join(",", New Database().RunSelectSQL("SELECT Name, Tel, Jf FROM CustomerInfo WHERE Kh = '1001'").Table.Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
     Public Sub FollowUpIsDueFromJoiningAndAgainOnItsNextDate()
         Dim db As New Database
         db.RunSQL("INSERT INTO CustomerInfo (ID, Kh, Name) VALUES ('a', '1001', '张三')")

@@ -2,14 +2,11 @@
 
 ''' <summary>What every test needs: a fresh database and answers to the program's modal boxes.</summary>
 Module UI
-    Private ReadOnly settings As String = IO.Path.Combine(IO.Path.GetTempPath(), "part-tests-settings")
-
-    ''' <summary>Closes the screens of the test before; points the program at a new database file and at settings of the tests' own.</summary>
+    ''' <summary>Closes the screens of the test before; points the program at a new database file (its settings are the tests' own: test.runsettings).</summary>
     Public Sub NewDb()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             f.Dispose()
         Next
-        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", settings)
         Database.sConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString & ".mdb")
     End Sub
 

@@ -38,7 +38,9 @@ Public Class FrmLogin
         If Not Database.blnReg AndAlso RemainDay <= 0 Then
             MsgBox("试用期已满，请注册后使用！", MsgBoxStyle.Exclamation, "提示")
             Dim frm As New FrmReg
-            frm.ShowDialog()
+            ' The registration screen opens once this dialog has ended, so the start ends with it.
+            AddHandler FormClosed, Sub() frm.ShowDialog()
+            Me.Close()
             Exit Sub
         End If
         strKL = view(cboName.SelectedIndex)("Pwd").ToString

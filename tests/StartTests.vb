@@ -54,6 +54,7 @@ Public Class StartTests
         Dim boxes = Answer(Sub() frm.btnLogin.PerformClick())
         Assert.Contains("试用期已满", boxes(0))
         Assert.Equal(2, boxes.Count) ' the message, then the registration form
+        Assert.True(frm.IsDisposed)
         Assert.False(frm.bResult)
     End Sub
 End Class

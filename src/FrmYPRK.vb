@@ -62,10 +62,7 @@ Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.Even
         Next
         dgvName.Visible = False
         tslSum.Text = dt.Rows.Count
-        tslJJ.Text = Format(db.Sum(dt, "JJJE"), "0.00")
-        tslPF.Text = Format(db.Sum(dt, "PFJE"), "0.00")
-        tslLS.Text = Format(db.Sum(dt, "LSJE"), "0.00")
-        tslCE.Text = Format(db.Sum(dt, "JXCJ"), "0.00")
+        db.ShowSums(dt, tslJJ, "JJJE", tslPF, "PFJE", tslLS, "LSJE", tslCE, "JXCJ")
         ' Unless kept for the next line, the acceptance fields go back to their first choice.
         If chkBJ.Checked Then Exit Sub
         For Each cbo As ComboBox In New ComboBox() {cboBZ, cboYSJL, cboWGZL, cboHGZ, cboCGY, cboYSR, cboCCTJ}

@@ -51,10 +51,7 @@ Partial Class FrmYPTK
         dgvName.Visible = False
         dgvYP.Visible = False
         tslSum.Text = dtInfo.Rows.Count
-        tslJJ.Text = Format(db.Sum(dtInfo, "JJJE"), "0.00")
-        tslPF.Text = Format(db.Sum(dtInfo, "PFJE"), "0.00")
-        tslLS.Text = Format(db.Sum(dtInfo, "LSJE"), "0.00")
-        tslCE.Text = Format(db.Sum(dtInfo, "JXCJ"), "0.00")
+        db.ShowSums(dtInfo, tslJJ, "JJJE", tslPF, "PFJE", tslLS, "LSJE", tslCE, "JXCJ")
     End Sub
 
     Private Sub txtYP_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYP.TextChanged

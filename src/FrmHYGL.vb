@@ -96,6 +96,11 @@ Public Class FrmHYGL
         If txtJF.Text = "" Then
             txtJF.Text = "0"
         End If
+        If Not IsNumeric(txtAge.Text) Or Not IsNumeric(txtJF.Text) Then
+            MsgBox("年龄和积分必须是数字！", MsgBoxStyle.Information, "提示")
+            txtAge.Focus()
+            Exit Sub
+        End If
         '保存卡片信息
         If ZT = True Then
             ' The duplicate card check runs only when adding. Quotes are doubled so a card number
@@ -213,8 +218,10 @@ Public Class FrmHYGL
 
     Private Sub dgvInfo_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvInfo.CurrentCellChanged
         ZT = False
-        ' With no rows there is no current row to read.
-        If dgvInfo.RowCount = 0 Then
+        ' With no current row (no rows, or the current cell cleared) there is nothing to read
+        ' or edit, so the form goes back to add mode.
+        If dgvInfo.CurrentRow Is Nothing Then
+            ZT = True
             Call [Empty]()
             Exit Sub
         End If
@@ -250,7 +257,13 @@ Public Class FrmHYGL
     End Sub
 
     Private Sub tsbDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDel.Click
-        If db.DeleteItem("CustomerInfo", dgvInfo) Then dgvInfo.Rows.Remove(dgvInfo.CurrentRow)
+        If db.DeleteItem("CustomerInfo", dgvInfo) Then
+            ' The row leaves the bound table, as on the bill screens. The current cell is cleared
+            ' first, since Mono would move it onto the removed row; the boxes empty for a new member.
+            Dim row As DataRow = dgvInfo.CurrentRow.DataBoundItem.Row
+            dgvInfo.CurrentCell = Nothing
+            dt.Rows.Remove(row)
+        End If
     End Sub
 
     Private Sub tsbOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOut.Click

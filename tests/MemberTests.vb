@@ -17,14 +17,20 @@ Public Class MemberTests
     Public Sub MembersAreAddedEditedDeletedAndExported()
         Dim frm = CType(Open("会员管理ToolStripMenuItem"), FrmHYGL)
         Assert.Contains("会员卡号", Answer(Sub() AddMember(frm, "", "无卡")).Single)
+        frm.tsbNew.PerformClick()
+        frm.txtKH.Text = "1009"
+        frm.txtName.Text = "赵六"
+        frm.txtAge.Text = "三十"
+        Assert.Contains("数字", Answer(Sub() frm.btnSave.PerformClick()).Single)
         AddMember(frm, "1001", "张三")
         AddMember(frm, "1002", "李四")
-        AddMember(frm, "1003", "王五")
         frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(1).Cells(0)
         frm.tsbEdit.PerformClick()
         Assert.Equal("李四", frm.txtName.Text)
         frm.txtTel.Text = "13800000000"
         Answer(Sub() frm.btnSave.PerformClick())
+        ' New after a selected row adds, and leaves the selected member as it is.
+        AddMember(frm, "1003", "王五")
         frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(0).Cells(0)
         Answer(Sub() frm.tsbDel.PerformClick(), DialogResult.Yes)
 
@@ -38,6 +44,16 @@ Public Class MemberTests
         Assert.StartsWith("""会员卡号"",""姓名""", csv(0))
         Assert.Equal(3, csv.Length)
         Assert.Contains("""李四""", csv(1))
+        ' Each delete removes the selected member; once none is left, what is typed in is added.
+        For i As Integer = 1 To 2
+            frm.dgvInfo.CurrentCell = frm.dgvInfo.Rows(0).Cells(0)
+            Answer(Sub() frm.tsbDel.PerformClick(), DialogResult.Yes)
+        Next
+        frm.txtKH.Text = "1004"
+        frm.txtName.Text = "赵六"
+        Answer(Sub() frm.btnSave.PerformClick())
+        Assert.Equal("1004", New Database().RunSelectSQL("SELECT Kh FROM CustomerInfo").Table.Rows.Cast(Of DataRow).Single()(0))
+        Assert.Equal("1004", frm.dgvInfo.Rows.Cast(Of DataGridViewRow).Single().Cells(0).Value)
     End Sub
 
     <Fact>

@@ -5,9 +5,6 @@ Public Class FrmGSPJKYP
     Private m_DT As DataTable
     Private ls_SQL As String
 
-    ''' <summary>
-    ''' No Handles clause, so this runs only when attached through AddHandler.
-    ''' </summary>
     Private Sub FrmGSPJKYP_Close(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub

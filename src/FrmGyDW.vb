@@ -17,10 +17,9 @@ Public Class FrmGYDW
   End Sub
 
   ''' <summary>
-  ''' Handles CellContentClick, not CellClick, and passes Nothing, so tsbEdit_Click must not use
-  ''' sender or e.
+  ''' Passes Nothing, so tsbEdit_Click must not use sender or e.
   ''' </summary>
-  Private Sub dgvInfo_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvInfo.CellContentClick
+  Private Sub dgvInfo_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvInfo.CellContentClick
     tsbEdit_Click(Nothing, Nothing)
   End Sub
 

@@ -122,96 +122,96 @@ Partial Public Class FrmMain
         OpenChild(Activator.CreateInstance(CType(sender, ToolStripItem).Tag))
     End Sub
 
-    Private Sub Feature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YPRK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmYPRK)
     End Sub
 
-    Private Sub Feature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YPTK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmYPTK)
     End Sub
 
-    Private Sub Feature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YPTJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmYPTJ)
     End Sub
 
-    Private Sub Feature4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RKCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmRKCX)
     End Sub
 
-    Private Sub Feature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DGYP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmDGYP)
     End Sub
 
-    Private Sub Feature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub XQYJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmXQYJ)
     End Sub
 
-    Private Sub Feature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KCCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmKCCX)
     End Sub
 
-    Private Sub Feature8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HYGL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmHYGL)
     End Sub
 
-    Private Sub Feature9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YPJXC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenChild(New FrmYPJXC)
     End Sub
 
     ''' <summary>
-    ''' Toolbar and quick buttons forward with Nothing for sender and e, so the Feature handlers
-    ''' they call must not read either argument.
+    ''' Toolbar and quick buttons forward with Nothing for sender and e, so the handlers they
+    ''' call must not read either argument.
     ''' </summary>
     Private Sub tsbYYDJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbYYDJ.Click
-        Feature1_Click(Nothing, Nothing)
+        YPRK_Click(Nothing, Nothing)
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        Feature2_Click(Nothing, Nothing)
+        YPTK_Click(Nothing, Nothing)
     End Sub
 
     Private Sub tsbCFFY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCFFY.Click
-        Feature3_Click(Nothing, Nothing)
+        YPTJ_Click(Nothing, Nothing)
     End Sub
 
     Private Sub tsbFYCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbFYCX.Click
-        Feature4_Click(Nothing, Nothing)
+        RKCX_Click(Nothing, Nothing)
     End Sub
 
     Private Sub tsbCYJZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCYJZ.Click
-        Feature5_Click(Nothing, Nothing)
+        DGYP_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRK.Click
-        Feature1_Click(Nothing, Nothing)
+    Private Sub btnRK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRK.Click
+        YPRK_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXS.Click
-        Feature2_Click(Nothing, Nothing)
+    Private Sub btnXS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXS.Click
+        YPTK_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTJ.Click
-        Feature3_Click(Nothing, Nothing)
+    Private Sub btnTJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTJ.Click
+        YPTJ_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDGYP.Click
-        Feature5_Click(Nothing, Nothing)
+    Private Sub btnDGYP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDGYP.Click
+        DGYP_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYXQ.Click
-        Feature6_Click(Nothing, Nothing)
+    Private Sub btnYXQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYXQ.Click
+        XQYJ_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKCCX.Click
-        Feature7_Click(Nothing, Nothing)
+    Private Sub btnKCCX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKCCX.Click
+        KCCX_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHY.Click
-        Feature8_Click(Nothing, Nothing)
+    Private Sub btnHY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHY.Click
+        HYGL_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub QuickFeature9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMLTJ.Click
-        Feature9_Click(Nothing, Nothing)
+    Private Sub btnMLTJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMLTJ.Click
+        YPJXC_Click(Nothing, Nothing)
     End Sub
 
 #End Region

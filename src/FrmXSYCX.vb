@@ -18,7 +18,7 @@ Public Class FrmXSYCX
     ''' <summary>
     ''' Hides the popup list as soon as the mouse leaves it, so it never stays open over the grid.
     ''' </summary>
-    Private Sub dgvName_Handle_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvName.MouseLeave
+    Private Sub dgvName_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvName.MouseLeave
         dgvName.Visible = False
     End Sub
 
@@ -34,7 +34,7 @@ Public Class FrmXSYCX
         Me.Close()
     End Sub
 
-    Private Sub txtXS_Handle_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtXS.GotFocus
+    Private Sub txtXS_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtXS.GotFocus
         txtXS.Focus()
 
     End Sub

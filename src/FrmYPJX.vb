@@ -13,7 +13,7 @@ Public Class FrmYPJX
 
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        PrepareRecord()
+        SaveRecord()
 
     End Sub
 
@@ -51,7 +51,7 @@ Public Class FrmYPJX
         tslZT.Text = lblZT.Text
     End Sub
 
-    Private Sub PrepareRecord()
+    Private Sub SaveRecord()
         If m_objDb.SaveItem("DrugForm", m_IsNew, "ID,Name", txtID.Text.Trim, txtName.Text.Trim) Then Call FrmYPJX_Load(Nothing, Nothing)
     End Sub
 

@@ -14,7 +14,7 @@ Public Class FrmYPLB
 
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        PrepareRecord()
+        SaveRecord()
 
     End Sub
 
@@ -52,7 +52,7 @@ Public Class FrmYPLB
         tslZT.Text = lblZT.Text
     End Sub
 
-    Private Sub PrepareRecord()
+    Private Sub SaveRecord()
         If m_objDb.SaveItem("DrugClass", m_IsNew, "ID,Name", txtID.Text.Trim, txtName.Text.Trim) Then Call FrmYPLB_Load(Nothing, Nothing)
     End Sub
 

@@ -22,7 +22,7 @@ Partial Public Class FrmYPTJ
         ZalbeRa.Startup()
     End Sub
 
-    Private Sub FrmYPTJ_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+    Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 

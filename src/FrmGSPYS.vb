@@ -21,10 +21,8 @@ Public Class FrmGSPYS
     ''' <summary>The second tab: the listed lines counted by conclusion and acceptor.</summary>
     Private Sub ShowSummary()
         dt2 = db.NewTable("YSJL,YSR,NUM,SL", "NUM,SL")
-        For Each g In dt1.Rows.Cast(Of DataRow).GroupBy(Function(r) r("YSJL").ToString & vbTab & r("YSR").ToString)
-            str1 = g.Key.Split(vbTab)(0)
-            str2 = g.Key.Split(vbTab)(1)
-            dt2.Rows.Add(str1, str2, g.Count, g.Sum(Function(r) Val(r("SL").ToString)))
+        For Each g In dt1.Rows.Cast(Of DataRow).GroupBy(Function(r) New With {Key .YSJL = r("YSJL").ToString, Key .YSR = r("YSR").ToString})
+            dt2.Rows.Add(g.Key.YSJL, g.Key.YSR, g.Count, g.Sum(Function(r) Val(r("SL").ToString)))
         Next
         db.FillGrid(dgvYS, dt2.DefaultView, "验收结论", "验收人", "笔数", "数量")
     End Sub

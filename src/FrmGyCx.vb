@@ -28,8 +28,7 @@ Public Class FrmGYCX
 
   Private Sub FrmGYCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     DB.InitQuery(Nothing, dtpBegin, dtpEnd)
-    dtPhone = DB.RunSelectSQL("SELECT Name FROM SupplierInfo ORDER BY ID")
-    tsbGY.Items.AddRange(dtPhone.Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+    tsbGY.Items.AddRange(DB.RunSelectSQL("SELECT Name FROM SupplierInfo ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
   End Sub
 
   Private Sub ShowLines(ByVal where As String, ByVal ParamArray values() As Object)
@@ -41,8 +40,7 @@ Public Class FrmGYCX
   ''' <summary>The chosen supplier's receipt lines of the dates.</summary>
   Private Sub tsbGY_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGY.SelectedIndexChanged, dtpBegin.ValueChanged, dtpEnd.ValueChanged
     If tsbGY.SelectedIndex < 0 Then Exit Sub
-    str = tsbGY.Text
-    ShowLines("b.GY = ? AND b.RQ >= ? AND b.RQ < ?", str, dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.AddDays(1).ToString("yyyy-MM-dd"))
+    ShowLines("b.GY = ? AND b.RQ >= ? AND b.RQ < ?", tsbGY.Text, dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.AddDays(1).ToString("yyyy-MM-dd"))
   End Sub
 
   Private Sub tsbAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAll.Click

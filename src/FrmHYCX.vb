@@ -69,7 +69,7 @@ Public Class FrmHYCX
     Private Sub btnFind1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind1.Click
         ViewCG = Database.RunSelectSQL("SELECT b.DJH, b.RQ, y.Name, y.GG, y.DW, d.SL, d.SJ, d.SL * d.SJ AS JE FROM (SaleBill b INNER JOIN SaleBillDetail d ON b.DJH = d.DJH) INNER JOIN DrugInfo y ON d.YPID = y.ID WHERE b.HYKH = ? AND b.RQ >= ? AND b.RQ < ? ORDER BY b.RQ", txtHY.Text.Trim, dtpBegin1.Value.ToString("yyyy-MM-dd"), dtpEnd1.Value.AddDays(1).ToString("yyyy-MM-dd"))
         dtCG = Database.FillGrid(dgvInfo1, ViewCG, "单号", "日期", "药品名称", "规格", "单位", "数量", "售价", "金额")
-        lblZT.Text = "共 " & ViewCG.Count & " 条，金额合计 " & Format(Val(dtCG.Compute("SUM(JE)", "").ToString), "0.00")
+        lblZT.Text = "共 " & ViewCG.Count & " 条，金额合计 " & Format(Database.Sum(dtCG, "JE"), "0.00")
     End Sub
 
     ''' <summary>Every member's purchase totals in the date range.</summary>

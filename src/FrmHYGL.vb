@@ -62,7 +62,6 @@ Public Class FrmHYGL
         ' Cells(12).
         dgvInfo.Columns(12).Visible = False
 
-        Dim dd As New DataTable
         Dim sql As String = "Select * From CustomerInfo "
         With conn
             ' The connection is opened only when closed, because opening an already open
@@ -138,7 +137,7 @@ Public Class FrmHYGL
                     .AddWithValue("@Jf", txtJF.Text)
                     .AddWithValue("@ID", ID)
                 End With
-                Dim n As Integer = cmd.ExecuteNonQuery
+                cmd.ExecuteNonQuery()
             End With
             MsgBox("新客户信息保存完毕！", MsgBoxStyle.Information, "成功")
             ' Age and Jf text convert to Double here, for example "35" becomes 35.0.
@@ -168,7 +167,7 @@ Public Class FrmHYGL
                     .AddWithValue("@Jf", txtJF.Text)
                     .AddWithValue("@ID", ID)
                 End With
-                Dim n As Integer = cmd.ExecuteNonQuery
+                cmd.ExecuteNonQuery()
             End With
 
             MsgBox("新客户信息保存完毕！", MsgBoxStyle.Information, "成功")

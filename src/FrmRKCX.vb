@@ -36,8 +36,7 @@ Partial Public Class FrmRKCX
 
     ''' <summary>The receipt lines of the dates and the category.</summary>
     Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
-        DtState = tsbLB.Text
-        ShowLines("b.RQ >= ? AND b.RQ < ? AND (? = '全部' OR y.LB = ?)", dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.AddDays(1).ToString("yyyy-MM-dd"), DtState, DtState)
+        ShowLines("b.RQ >= ? AND b.RQ < ? AND (? = '全部' OR y.LB = ?)", dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.AddDays(1).ToString("yyyy-MM-dd"), tsbLB.Text, tsbLB.Text)
     End Sub
 
     Private Sub tsbAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAll.Click

@@ -29,8 +29,8 @@ Public Class FrmXQYJ
 
     ''' <summary>The stock whose expiry falls in the dates, in the ticked category, nearest expiry first.</summary>
     Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
-        SortField = IIf(chkLB.Checked, cboLB.Text, "全部")
-        MyInitDS = MyDatabase.StockLines(dgvInfo, "s.YXQ >= ? AND s.YXQ <= ? AND (? = '全部' OR y.LB = ?)", dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.ToString("yyyy-MM-dd"), SortField, SortField)
+        Dim lb As String = IIf(chkLB.Checked, cboLB.Text, "全部")
+        MyInitDS = MyDatabase.StockLines(dgvInfo, "s.YXQ >= ? AND s.YXQ <= ? AND (? = '全部' OR y.LB = ?)", dtpBegin.Value.ToString("yyyy-MM-dd"), dtpEnd.Value.ToString("yyyy-MM-dd"), lb, lb)
         tsl0.Text = "共 " & MyInitDS.Rows.Count & " 条"
         MyDatabase.ShowSums(MyInitDS, tslNum, "SL", tslJE, "JJJE")
     End Sub

@@ -48,8 +48,7 @@ Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.Even
     ''' <summary>Starts a new bill: next number, today's date, no lines.</summary>
     Private Sub tsbClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClear.Click
         dt.Rows.Clear()
-        arrHH = db.NextNo("RK", "InBill")
-        tbID.Text = arrHH
+        tbID.Text = db.NextNo("RK", "InBill")
         dtpDate.Value = Today
         txtGY.Text = ""
         txtFP.Text = ""

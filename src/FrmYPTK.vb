@@ -36,8 +36,7 @@ Partial Class FrmYPTK
     ''' <summary>Starts a new bill: next number, today's date, no lines.</summary>
     Private Sub tsbClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClear.Click
         dtInfo.Rows.Clear()
-        strKey = db.NextNo("TK", "BackBill")
-        tbID.Text = strKey
+        tbID.Text = db.NextNo("TK", "BackBill")
         dtpDate.Value = Today
         txtGY.Text = ""
         txtFP.Text = ""

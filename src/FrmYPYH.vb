@@ -18,8 +18,7 @@ Public Class FrmYPYH
     End Sub
 
     Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
-        strWhere = tsbLB.Text
-        dt = db.StockLines(dgvInfo, "(? = '全部' OR y.LB = ?)", strWhere, strWhere)
+        dt = db.StockLines(dgvInfo, "(? = '全部' OR y.LB = ?)", tsbLB.Text, tsbLB.Text)
         tslNum.Text = dt.Rows.Count
     End Sub
 

@@ -18,7 +18,7 @@ Public Class DialogTests
         ' Each button's text names its screen.
         Dim screens As New Dictionary(Of String, Type) From {{"药品入库", GetType(FrmYPRK)}, {"药品退货", GetType(FrmYPTK)}, {"药品调价", GetType(FrmYPTJ)}, {"入库查询", GetType(FrmRKCX)}, {"待购药品", GetType(FrmDGYP)}, {"效期预警", GetType(FrmXQYJ)}, {"库存查询", GetType(FrmKCCX)}, {"会员管理", GetType(FrmHYGL)}, {"进销存报表", GetType(FrmYPJXC)}}
         For Each name In names
-            ' A new main window each time: the screens whose own issue is still open fail on load.
+            ' A new main window each time, so its one child is the screen just opened.
             Dim main As New FrmMain
             main.Show()
             Dim item As Object = Ctl(main, name)

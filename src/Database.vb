@@ -306,9 +306,14 @@ Partial Public Class Database
         dgv.BringToFront()
     End Sub
 
+    ''' <summary>The names of a table's records (ID, Name), in the order of their codes.</summary>
+    Public Function Names(ByVal table As String) As String()
+        Return RunSelectSQL("SELECT Name FROM " & table & " ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray
+    End Function
+
     ''' <summary>The acceptance lists: packaging, conclusion, appearance, certificate, buyer, acceptor, storage.</summary>
     Public Sub InitAcceptance(ByVal ParamArray cbos() As ComboBox)
-        Dim users() As Object = RunSelectSQL("SELECT Name FROM sys_User ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray
+        Dim users() As Object = Names("sys_User")
         Dim lists()() As Object = {New Object() {"完好", "破损"}, New Object() {"合格", "不合格"}, New Object() {"良好", "一般", "差"}, New Object() {"有", "无"}, users, users, New Object() {"常温", "阴凉", "冷藏"}}
         For i As Integer = 0 To cbos.Length - 1
             cbos(i).Items.AddRange(lists(i))
@@ -320,7 +325,7 @@ Partial Public Class Database
     Public Sub InitQuery(ByVal lb As ToolStripComboBox, ByVal dtpBegin As DateTimePicker, ByVal dtpEnd As DateTimePicker)
         If lb IsNot Nothing Then
             lb.Items.Add("全部")
-            lb.Items.AddRange(RunSelectSQL("SELECT Name FROM DrugClass ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+            lb.Items.AddRange(Names("DrugClass"))
             lb.SelectedIndex = 0
         End If
         If dtpBegin IsNot Nothing Then

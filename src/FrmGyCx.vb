@@ -28,7 +28,7 @@ Public Class FrmGYCX
 
   Private Sub FrmGYCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     DB.InitQuery(Nothing, dtpBegin, dtpEnd)
-    tsbGY.Items.AddRange(DB.RunSelectSQL("SELECT Name FROM SupplierInfo ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+    tsbGY.Items.AddRange(DB.Names("SupplierInfo"))
   End Sub
 
   Private Sub ShowLines(ByVal where As String, ByVal ParamArray values() As Object)

@@ -23,7 +23,7 @@ Public Class FrmXQYJ
     Private Sub FrmXQYJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dtpBegin.Value = Today
         dtpEnd.Value = Today.AddMonths(3)
-        cboLB.Items.AddRange(MyDatabase.RunSelectSQL("SELECT Name FROM DrugClass ORDER BY ID").Table.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
+        cboLB.Items.AddRange(MyDatabase.Names("DrugClass"))
         Call tsbBegin_Click(Nothing, Nothing)
     End Sub
 

@@ -46,9 +46,9 @@ Partial Public Class FrmYDWH
 
     Private Sub FrmYDWH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mDb = New Database
-        FillCombo(cboDW, "SELECT Name FROM DrugUnit ORDER BY ID")
-        FillCombo(cboLB, "SELECT Name FROM DrugClass ORDER BY ID")
-        FillCombo(cboJX, "SELECT Name FROM DrugForm ORDER BY ID")
+        cboDW.Items.AddRange(mDb.Names("DrugUnit"))
+        cboLB.Items.AddRange(mDb.Names("DrugClass"))
+        cboJX.Items.AddRange(mDb.Names("DrugForm"))
         cboCL.Items.AddRange(New Object() {"是", "否"})
         cboTJ.Items.AddRange(New Object() {"常温", "阴凉", "冷藏"})
         ' The tree holds every category under one root for all drugs.
@@ -60,13 +60,6 @@ Partial Public Class FrmYDWH
         root.Expand()
         trwFL.SelectedNode = root
         Call tsbNew_Click(Nothing, Nothing)
-    End Sub
-
-    Private Sub FillCombo(ByVal cbo As ComboBox, ByVal sql As String)
-        cbo.Items.Clear()
-        For Each row As DataRowView In mDb.RunSelectSQL(sql)
-            cbo.Items.Add(row("Name").ToString)
-        Next
     End Sub
 
     ''' <summary>Shows the drugs the query finds.</summary>

@@ -134,6 +134,8 @@ Partial Public Class Database
         Next
         RemoveHandler dgv.DataBindingComplete, AddressOf KeepHeads
         AddHandler dgv.DataBindingComplete, AddressOf KeepHeads
+        RemoveHandler dgv.MouseUp, AddressOf PickRow
+        AddHandler dgv.MouseUp, AddressOf PickRow
         dgv.DataSource = dv.Table
         KeepHeads(dgv, Nothing)
         Return dv.Table
@@ -144,6 +146,13 @@ Partial Public Class Database
         For Each c As DataGridViewColumn In sender.Columns
             c.HeaderText = sender.DataSource.Columns(c.DataPropertyName).Caption
         Next
+    End Sub
+
+    ''' <summary>Makes a row clicked on its header the current row, as Windows does; Mono only selects it and raises no row header event.</summary>
+    Public Shared Sub PickRow(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim dgv As DataGridView = sender
+        Dim hit As DataGridView.HitTestInfo = dgv.HitTest(e.X, e.Y)
+        If hit.Type = DataGridViewHitTestType.RowHeader Then dgv.CurrentCell = dgv(dgv.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, hit.RowIndex)
     End Sub
 
     ''' <summary>

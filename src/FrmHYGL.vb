@@ -46,6 +46,7 @@ Public Class FrmHYGL
             .Columns.Add("ID", GetType(String))
         End With
         dgvInfo.DataSource = dt
+        AddHandler dgvInfo.MouseUp, AddressOf Database.PickRow
         dgvInfo.Columns(0).HeaderText = "会员卡号"
         dgvInfo.Columns(1).HeaderText = "姓名"
         dgvInfo.Columns(2).HeaderText = "性别"

@@ -55,4 +55,24 @@ Public Class ListTests
         Assert.Equal("01,甲", Rows(table).Substring(0, 4))
         Assert.Equal(1, Ctl(frm, "dgvInfo").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub ARowPickedByItsHeaderIsTheOneEditedAndDeleted()
+        Dim frm As Form = Open("供药单位设置ToolStripMenuItem")
+        Save(frm, "01", "甲")
+        Save(frm, "02", "乙")
+        Save(frm, "03", "丙")
+        ' A click on the second row's header, as the mouse gives it: down, then up.
+        Dim dgv As DataGridView = Ctl(frm, "dgvInfo")
+        Dim r = dgv.GetCellDisplayRectangle(-1, 1, False)
+        For Each m As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        Next
+        Ctl(frm, "tsbEdit").PerformClick()
+        Assert.Equal("02", Ctl(frm, "txtID").Text)
+        Answer(Sub() Ctl(frm, "tsbDel").PerformClick(), DialogResult.No)
+        Assert.Contains("02,", Rows("SupplierInfo"))
+        Answer(Sub() Ctl(frm, "tsbDel").PerformClick(), DialogResult.Yes)
+        Assert.Equal({"01", "03"}, Rows("SupplierInfo").Split(";"c).Select(Function(l) l.Substring(0, 2)))
+    End Sub
 End Class
